@@ -1,0 +1,202 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class WeltJahrKal
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        If disposing AndAlso components IsNot Nothing Then
+            components.Dispose()
+        End If
+        MyBase.Dispose(disposing)
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.GB_Header = New System.Windows.Forms.GroupBox
+        Me.L_JulGreg = New System.Windows.Forms.Label
+        Me.L_Jahr = New System.Windows.Forms.Label
+        Me.L_Header = New System.Windows.Forms.Label
+        Me.GB_JulGreg = New System.Windows.Forms.GroupBox
+        Me.BN_Gregor = New System.Windows.Forms.Button
+        Me.BN_Julian = New System.Windows.Forms.Button
+        Me.L_JuGrJahr = New System.Windows.Forms.Label
+        Me.TB_JahrInp = New System.Windows.Forms.TextBox
+        Me.L_Status = New System.Windows.Forms.Label
+        Me.BN_UpDown = New System.Windows.Forms.Button
+        Me.P_Canvas = New System.Windows.Forms.Panel
+        Me.GB_Header.SuspendLayout()
+        Me.GB_JulGreg.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'GB_Header
+        '
+        Me.GB_Header.Controls.Add(Me.L_Jahr)
+        Me.GB_Header.Controls.Add(Me.L_Header)
+        Me.GB_Header.Location = New System.Drawing.Point(16, 16)
+        Me.GB_Header.Name = "GB_Header"
+        Me.GB_Header.Size = New System.Drawing.Size(760, 48)
+        Me.GB_Header.TabIndex = 4
+        Me.GB_Header.TabStop = False
+        '
+        'L_JulGreg
+        '
+        Me.L_JulGreg.AutoSize = True
+        Me.L_JulGreg.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_JulGreg.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_JulGreg.Location = New System.Drawing.Point(205, 19)
+        Me.L_JulGreg.Name = "L_JulGreg"
+        Me.L_JulGreg.Size = New System.Drawing.Size(2, 18)
+        Me.L_JulGreg.TabIndex = 2
+        Me.L_JulGreg.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'L_Jahr
+        '
+        Me.L_Jahr.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Jahr.Location = New System.Drawing.Point(511, 14)
+        Me.L_Jahr.Name = "L_Jahr"
+        Me.L_Jahr.Size = New System.Drawing.Size(56, 26)
+        Me.L_Jahr.TabIndex = 1
+        Me.L_Jahr.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'L_Header
+        '
+        Me.L_Header.Font = New System.Drawing.Font("Microsoft Sans Serif", 14.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Header.Location = New System.Drawing.Point(193, 14)
+        Me.L_Header.Name = "L_Header"
+        Me.L_Header.Size = New System.Drawing.Size(266, 26)
+        Me.L_Header.TabIndex = 0
+        Me.L_Header.Text = "Bürgerlicher Jahreskalender"
+        Me.L_Header.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        '
+        'GB_JulGreg
+        '
+        Me.GB_JulGreg.Controls.Add(Me.L_JulGreg)
+        Me.GB_JulGreg.Controls.Add(Me.BN_Gregor)
+        Me.GB_JulGreg.Controls.Add(Me.BN_Julian)
+        Me.GB_JulGreg.Controls.Add(Me.L_JuGrJahr)
+        Me.GB_JulGreg.Controls.Add(Me.TB_JahrInp)
+        Me.GB_JulGreg.FlatStyle = System.Windows.Forms.FlatStyle.System
+        Me.GB_JulGreg.Location = New System.Drawing.Point(25, 72)
+        Me.GB_JulGreg.Name = "GB_JulGreg"
+        Me.GB_JulGreg.Size = New System.Drawing.Size(702, 48)
+        Me.GB_JulGreg.TabIndex = 5
+        Me.GB_JulGreg.TabStop = False
+        '
+        'BN_Gregor
+        '
+        Me.BN_Gregor.BackColor = System.Drawing.SystemColors.Control
+        Me.BN_Gregor.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BN_Gregor.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BN_Gregor.Location = New System.Drawing.Point(322, 15)
+        Me.BN_Gregor.Name = "BN_Gregor"
+        Me.BN_Gregor.Size = New System.Drawing.Size(144, 25)
+        Me.BN_Gregor.TabIndex = 1
+        Me.BN_Gregor.Text = "Gregorian. Kalender"
+        Me.BN_Gregor.UseVisualStyleBackColor = True
+        '
+        'BN_Julian
+        '
+        Me.BN_Julian.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BN_Julian.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.BN_Julian.Location = New System.Drawing.Point(9, 15)
+        Me.BN_Julian.Name = "BN_Julian"
+        Me.BN_Julian.Size = New System.Drawing.Size(144, 25)
+        Me.BN_Julian.TabIndex = 0
+        Me.BN_Julian.Text = "Julian. Kalender"
+        Me.BN_Julian.UseVisualStyleBackColor = False
+        '
+        'L_JuGrJahr
+        '
+        Me.L_JuGrJahr.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_JuGrJahr.Location = New System.Drawing.Point(598, 19)
+        Me.L_JuGrJahr.Name = "L_JuGrJahr"
+        Me.L_JuGrJahr.Size = New System.Drawing.Size(40, 16)
+        Me.L_JuGrJahr.TabIndex = 6
+        Me.L_JuGrJahr.Text = "Jahr"
+        Me.L_JuGrJahr.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        '
+        'TB_JahrInp
+        '
+        Me.TB_JahrInp.AcceptsReturn = True
+        Me.TB_JahrInp.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.TB_JahrInp.Location = New System.Drawing.Point(644, 16)
+        Me.TB_JahrInp.MaxLength = 4
+        Me.TB_JahrInp.Name = "TB_JahrInp"
+        Me.TB_JahrInp.Size = New System.Drawing.Size(48, 22)
+        Me.TB_JahrInp.TabIndex = 2
+        '
+        'L_Status
+        '
+        Me.L_Status.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.L_Status.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.L_Status.Location = New System.Drawing.Point(2, 529)
+        Me.L_Status.Name = "L_Status"
+        Me.L_Status.Size = New System.Drawing.Size(791, 24)
+        Me.L_Status.TabIndex = 8
+        Me.L_Status.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        'BN_UpDown
+        '
+        Me.BN_UpDown.BackColor = System.Drawing.SystemColors.Control
+        Me.BN_UpDown.Cursor = System.Windows.Forms.Cursors.Hand
+        Me.BN_UpDown.Location = New System.Drawing.Point(751, 299)
+        Me.BN_UpDown.Name = "BN_UpDown"
+        Me.BN_UpDown.Size = New System.Drawing.Size(25, 80)
+        Me.BN_UpDown.TabIndex = 4
+        Me.BN_UpDown.UseVisualStyleBackColor = False
+        '
+        'P_Canvas
+        '
+        Me.P_Canvas.Location = New System.Drawing.Point(25, 126)
+        Me.P_Canvas.Name = "P_Canvas"
+        Me.P_Canvas.Size = New System.Drawing.Size(709, 400)
+        Me.P_Canvas.TabIndex = 3
+        Me.P_Canvas.TabStop = True
+        '
+        'WeltJahrKal
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(96.0!, 96.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Dpi
+        Me.AutoScroll = True
+        Me.BackColor = System.Drawing.SystemColors.Control
+        Me.ClientSize = New System.Drawing.Size(794, 553)
+        Me.Controls.Add(Me.P_Canvas)
+        Me.Controls.Add(Me.BN_UpDown)
+        Me.Controls.Add(Me.L_Status)
+        Me.Controls.Add(Me.GB_JulGreg)
+        Me.Controls.Add(Me.GB_Header)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.KeyPreview = True
+        Me.Location = New System.Drawing.Point(0, 55)
+        Me.MaximizeBox = False
+        Me.Name = "WeltJahrKal"
+        Me.ShowInTaskbar = False
+        Me.SizeGripStyle = System.Windows.Forms.SizeGripStyle.Hide
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.Manual
+        Me.Text = "WeltJahrKal"
+        Me.GB_Header.ResumeLayout(False)
+        Me.GB_JulGreg.ResumeLayout(False)
+        Me.GB_JulGreg.PerformLayout()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents GB_JulGreg As System.Windows.Forms.GroupBox
+    Friend WithEvents L_JuGrJahr As System.Windows.Forms.Label
+    Friend WithEvents TB_JahrInp As System.Windows.Forms.TextBox
+    Friend WithEvents BN_Julian As System.Windows.Forms.Button
+    Friend WithEvents BN_Gregor As System.Windows.Forms.Button
+    Friend WithEvents L_Status As System.Windows.Forms.Label
+    Friend WithEvents BN_UpDown As System.Windows.Forms.Button
+    Friend WithEvents L_Jahr As System.Windows.Forms.Label
+    Friend WithEvents L_JulGreg As System.Windows.Forms.Label
+    Friend WithEvents GB_Header As System.Windows.Forms.GroupBox
+    Friend WithEvents P_Canvas As System.Windows.Forms.Panel
+    Friend WithEvents L_Header As System.Windows.Forms.Label
+End Class
