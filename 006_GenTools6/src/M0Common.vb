@@ -270,8 +270,8 @@ Public Module M0Common
 
     Friend Sub UserErr(ByVal aLabel As Windows.Forms.Label, _
                        ByVal ErrMess As String, _
-                       ByVal ErrCode As String, _
-                       ByVal HelpRef As Short)
+                       Optional ByVal ErrCode As String = "", _
+                       Optional ByVal HelpRef As Short = 0)
 
         ' Fehlermeldung im Bedienfeld eines Forms ausgeben
 

@@ -45,13 +45,14 @@ Public Module M0GTInit
         Dim Build As Integer = SysVersion.Build
         Dim RT As Integer = SysVersion.Revision
         ' And binds tighter than Or, so each line is one accepted platform and version pair. Every
-        ' Win32NT 6.x passes, and any other major version ends the program.
+        ' Win32NT 6.x and every Unix (Mono) passes; anything else ends the program.
         If Not (SysID = PlatformID.Win32Windows And Maj = 4 And Min = 10 Or _
                 SysID = PlatformID.Win32Windows And Maj = 4 And Min = 90 Or _
                 SysID = PlatformID.Win32NT And Maj = 5 And Min = 0 Or _
                 SysID = PlatformID.Win32NT And Maj = 5 And Min = 1 Or _
                 SysID = PlatformID.Win32NT And Maj = 5 And Min = 2 Or _
-                SysID = PlatformID.Win32NT And Maj = 6) Then
+                SysID = PlatformID.Win32NT And Maj = 6 Or _
+                SysID = PlatformID.Unix) Then
             Call WrongSystemAndTerminate()
         End If
         '

@@ -84,7 +84,7 @@ Public Class MainForm
     ''' no handler is registered, it throws.
     ''' </summary>
     Private Sub BN_Email_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BN_Email.Click
-        System.Diagnostics.Process.Start(DRATATIAEmail)
+        System.Diagnostics.Process.Start(HGSEmail)
     End Sub
 
     Private Sub BN_myHome_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BN_myHome.Click

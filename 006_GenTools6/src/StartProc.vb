@@ -104,6 +104,7 @@ Public Class StartProc
         Application.DoEvents() 'Füren wichtige Hintergrund-Tasks aus - bleibt ständg statt
     End Sub
     Private Sub StartProc_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+        If IsDisposed Then Exit Sub 'Load hat MainForm schon gezeigt und den Start-Screen freigegeben
         Application.DoEvents()
         Me.Cursor = Cursors.WaitCursor
         L_ModName.Text = U6_T1 & DLLDownObj.DownloadFileName & ControlChars.NewLine & U6_T2
