@@ -283,7 +283,7 @@ Public Module CalendarDLL
         NeuMoZy19(12, 9) = 310
         NeuMoZy19(12, 10) = 211
         NeuMoZy19(12, 11) = 212
-        NeuMoZy19(12, 12) = 0
+        NeuMoZy19(12, 12) = 3112
         NeuMoZy19(13, 0) = 3001
         NeuMoZy19(13, 1) = 2802
         NeuMoZy19(13, 2) = 3003

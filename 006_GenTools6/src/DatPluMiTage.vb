@@ -512,7 +512,8 @@ Public Class DatPluMiTage
         Dim Monat2 As Short = Datum2Monat
         Dim Tag2 As Short = Datum2Tag
         ' Borrows a month when Datum2's day is smaller. Example: 15.11.2023 to 10.02.2024 steps
-        ' back to January and, with 31 days returned, Tag2 becomes 41.
+        ' back to January and, with 31 days returned, Tag2 becomes 41. A month shorter than
+        ' Datum1's day counts as reaching that day: 31.01. to 01.03.2024 gives 0 / 1 / 1.
         If Tag2 < Datum1Tag Then
             Monat2 -= 1
             ' Stepping back from January wraps to December of the previous year.
@@ -521,7 +522,7 @@ Public Class DatPluMiTage
                 Jahr2 -= 1
             End If
             Dum01 = DLLObj.JuGrMonatsTage(Monat2, Jahr2, JulGreg)
-            Tag2 += Dum01
+            Tag2 += Math.Max(Dum01, Datum1Tag)
         End If
         ' Borrows a year when Datum2's month is smaller. In the example Monat2 1 becomes 13 and
         ' Jahr2 becomes 2023, giving 0 / 2 / 26.

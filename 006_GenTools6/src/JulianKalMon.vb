@@ -220,7 +220,7 @@ Partial Public Class JulianKalMon
         L_GTage.Text = C_ETGregKal
 
         If JahrIn * 100 + MonatIn < 158210 Then 'vor 10.1582
-            KalBlatt.DrawString(Jm_NoGreg.ToString, KalendBlattFont, drawBrush, 337, 316)
+            KalBlatt.DrawString(Jm_NoGreg.ToString, KalendBlattFont, drawBrush, 337, 64)
             Exit Sub
 
         ElseIf JahrIn * 100 + MonatIn = 158210 Then
@@ -297,7 +297,7 @@ Partial Public Class JulianKalMon
         End If
 
         If JahrIn * 100 + MonatIn < 158210 Then 'vor 10.1582
-            KalBlatt.DrawString(Jm_NoGreg.ToString, KalendBlattFont, drawBrush, 337, 316)
+            KalBlatt.DrawString(Jm_NoGreg.ToString, KalendBlattFont, drawBrush, 337, 64)
             Exit Sub
 
         ElseIf JahrIn * 100 + MonatIn = 158210 Then

@@ -62,7 +62,7 @@ Public Module M0ChrisFeiertage
     {101, 2402, 105, 2112, 2909, _
      2410, 2403}
     Friend FixDeuN1969Dat() As Short = New Short() _
-    {1504, 305, 307, 2909}
+    {1405, 305, 307, 2909}
 
     ''' <summary>
     ''' This array is aligned by index with FixDeuNorm, so an insertion must go into all three Norm

@@ -237,16 +237,17 @@ Module M0KathProtJaKa
             AdvNr = "1." : SoNr = 1
         Else : AdvNr = "2."
         End If
-        Li = LI_KathKal.Items(LiNr).ToString() & " " & C_ChrWoTg(6) & DatTrenner & AdvNr & M0ChrisFeiertage.SonnBezDeu(SoNr) & LatTrenner & M0ChrisFeiertage.SonnBezLat(SoNr)
+        ' K becomes 1 or 2, so the loop continues the count with 2 or 3. K is also the index of
+        ' the Latin name: SonnBezLat(1) is the first Sunday after Epiphany.
+        K = CShort(AdvNr.Substring(0, 1))                            ' 1.Advent oder 2. Advent erfahren
+        Li = LI_KathKal.Items(LiNr).ToString() & " " & C_ChrWoTg(6) & DatTrenner & AdvNr & M0ChrisFeiertage.SonnBezDeu(SoNr) & LatTrenner & M0ChrisFeiertage.SonnBezLat(K)
         LI_KathKal.Items.RemoveAt(LiNr)
         LI_KathKal.Items.Insert(LiNr, Li)
         LiNr += 1
-        ' K becomes 1 or 2, so the loop continues the count with 2 or 3.
-        K = CShort(AdvNr.Substring(0, 1))                            ' 1.Advent oder 2. Advent erfahren
         For Zeile = LiNr To FDOps - 10
             K += 1
             Li = LI_KathKal.Items(Zeile).ToString & " " & C_ChrWoTg(6) & DatTrenner & K.ToString & "." _
-                    & M0ChrisFeiertage.SonnBezDeu(SoNr) & LatTrenner & M0ChrisFeiertage.SonnBezLat(SoNr + Zeile - 1)
+                    & M0ChrisFeiertage.SonnBezDeu(SoNr) & LatTrenner & M0ChrisFeiertage.SonnBezLat(K)
             LI_KathKal.Items.RemoveAt(Zeile)
             LI_KathKal.Items.Insert(Zeile, Li)
         Next Zeile

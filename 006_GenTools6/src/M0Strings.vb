@@ -48,7 +48,7 @@ Partial Public Module M0Strings
     Friend C_Err20 As String = "Fehler aus DatIntToTMJ: "
     Friend C_Err21 As String = "Fehler aus UmrDatumInt: "
     Friend C_Err22 As String = ": Jüdisches Jahr muss > 4161 und <= 7761 sein."
-    Friend C_Err23 As String = ": Jüdisches Datum muss > 19. Tishri 5342 sein (15.10.1582)."
+    Friend C_Err23 As String = ": Jüdisches Datum muss > 19. Tishri 5343 sein (15.10.1582)."
     Friend C_Err24 As String = ": Jahr muss > 400 und <= 4000 sein."
     Friend C_Err25 As String = "Fehler aus JuGrToJued: "
     Friend C_Err26 As String = ": Datum muss <= 22. Kislev 7761 sein."

@@ -526,8 +526,8 @@ Public Class SunRiseSet
         End If
 
         ' Both labels show the same offset, because sunrise and sunset use the same zone.
-        Me.L_UTC1.Text = utcsymb & SelectedTimeOffset.ToString("00")
-        Me.L_UTC2.Text = utcsymb & SelectedTimeOffset.ToString("00")
+        Me.L_UTC1.Text = utcsymb & Math.Abs(SelectedTimeOffset).ToString("00")
+        Me.L_UTC2.Text = utcsymb & Math.Abs(SelectedTimeOffset).ToString("00")
 
         ' latitude response string for output line
         LatitudeStr = So_SuedlB

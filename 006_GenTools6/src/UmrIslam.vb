@@ -416,7 +416,7 @@ Public Class UmrIslam
         End If
 
         If DatumJMT < IslamKalBeginnDat Then
-            UserErr(L_Status, C_Err35, "", 0) ' Gregor.Datum vor Beginn kalendar. Rechung
+            UserErr(L_Status, C_ErrDatum, C_Err19, 0) ' Datum vor Beginn islam. Kalenderrechnung
             Exit Sub
         End If
 

@@ -535,8 +535,8 @@ Public Class UmrJued
 #Region "BC - 5 - Menu Entry Point Functions"
 
    ''' <summary>
-   ''' Switching to Gregorian rechecks both sides against GregKalBeginnDat, because a date accepted
-   ''' under the Julian calendar can lie before it.
+   ''' Switching to Gregorian rechecks the Jewish side against JuedKalAGregDat and the other side
+   ''' against GregKalBeginnDat, because a date accepted under the Julian calendar can lie before it.
    ''' </summary>
    Private Sub BN_Gregor_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BN_Gregor.Click
       JulGreg = False
@@ -551,10 +551,10 @@ Public Class UmrJued
       ClearAll()
       ' The Jewish side is only recalculated when its year was confirmed with Enter.
       If CheckValidYear() Then                                           'Recalculate using the new Kalendar display mode
-         If JahrIn * CInt(10 ^ 4) + MonatIn * 100 + TagIn >= GregKalBeginnDat Then
+         If JahrIn * CInt(10 ^ 4) + MonatIn * 100 + TagIn >= JuedKalAGregDat Then
             CalcJuedToJulGreg(DatumInt)
          Else
-            UserErr(L_Status, C_ErrDatum, C_Err09, 0)
+            UserErr(L_Status, C_ErrDatum, C_Err23, 0)
          End If
       End If
 

@@ -106,7 +106,7 @@ Public Class UmrJul
             Dim Datum As Integer = JahrIn * 10000 + MonatIn * 100 + TagIn
             If Datum < GregKalBeginnDat And JulGreg = False Then
                 UserErr(L_Status, C_ErrDatum, C_Err09, 0) : Exit Sub
-            ElseIf Datum < JulEndeDat And JulGreg = True Then
+            ElseIf Datum < JulEndeDat + 1 And JulGreg = True Then
                 UserErr(L_Status, C_ErrDatum, C_Err17, 0) : Exit Sub
             Else
                 TB_JahrInp.BackColor = TxtBoxInpColor                      ' Hintergrundfarbe der Eingabebox
@@ -199,7 +199,7 @@ Public Class UmrJul
         LB_Tage.SelectedIndex = TagIn - 1                     ' Tagesauswahl auf aktuellen Tag setzen
         If Datum < GregKalBeginnDat And JulGreg = False Then  ' 15.10.1582
             UserErr(L_Status, C_ErrDatum, C_Err09, 0) : Exit Sub ' Gregor. Kalender nicht vorhanden
-        ElseIf Datum < JulEndeDat And JulGreg = True Then     ' 04.10.1582
+        ElseIf Datum < JulEndeDat + 1 And JulGreg = True Then     ' 04.10.1582
             UserErr(L_Status, C_ErrDatum, C_Err17, 0) : Exit Sub ' Kein Datum abschätzbar
         End If
         DatumInt = JahrIn * 10000 + MonatIn * 100 + TagIn
