@@ -52,6 +52,31 @@ Public Module UI
                                  Nothing, {Args.GetType()}, Nothing).Invoke(Ctrl, {Args})
     End Sub
 
+    ''' <summary>
+    ''' Points a window's private drawing surface (a Graphics field that the window takes from
+    ''' CreateGraphics) at a blank bitmap, so that what it draws next can be read.
+    ''' </summary>
+    Public Function DrawInto(F As Form, Field As String, Width As Integer, Height As Integer) As Drawing.Bitmap
+        Dim Bmp As New Drawing.Bitmap(Width, Height)
+        F.GetType().GetField(Field, BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(F, Drawing.Graphics.FromImage(Bmp))
+        Return Bmp
+    End Function
+
+    ''' <summary>True when something dark (text, lines) was drawn inside the rectangle.</summary>
+    Public Function Inked(Bmp As Drawing.Bitmap, X As Integer, Y As Integer, W As Integer, H As Integer) As Boolean
+        For I = X To X + W - 1
+            For J = Y To Y + H - 1
+                If Bmp.GetPixel(I, J).GetBrightness() < 0.4 Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    ''' <summary>The items of a list box as text.</summary>
+    Public Function Lines(Box As ListBox) As String()
+        Return Box.Items.Cast(Of Object)().Select(Function(I) I.ToString()).ToArray()
+    End Function
+
     ''' <summary>Closes every window but the main one.</summary>
     Public Sub CloseOthers()
         For Each F As Form In Application.OpenForms.Cast(Of Form)().ToList()
