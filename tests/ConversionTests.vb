@@ -1,0 +1,131 @@
+Imports GenTools6
+Imports GenTools6.M0Strings
+
+''' <summary>Kalend.-Umr. and Feste menus: one test a job, the error paths, the mended slips.</summary>
+Public Class ConversionTests
+    Implements IDisposable
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        CloseOthers()
+    End Sub
+
+    <Fact>
+    Public Sub UmrJul_GregorianToJulian()
+        Dim W = Open(Of UmrJul)(Function(M) M.M_UmrJul)
+        Type(W.TB_JahrInp, "2024")
+        W.LB_Monate.SelectedIndex = 2
+        W.LB_Tage.SelectedIndex = 30
+        Assert.Equal("18. März 2024", W.TB_DatOut.Text)
+        Assert.Equal("Das ist ein Sonntag.", W.L_WochTag.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UmrJued_JewishToGregorian()
+        Dim W = Open(Of UmrJued)(Function(M) M.M_UmrJued)
+        Type(W.TB_JahrInp, "5785")
+        W.LB_Monate.SelectedIndex = 0
+        W.LB_Tage.SelectedIndex = 0
+        Assert.Equal("3. Oktober 2024", W.TB_DatOut.Text)
+        Assert.Equal("Das ist ein Donnerstag.", W.L_WochTag.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UmrIslam_IslamicToGregorian()
+        Dim W = Open(Of UmrIslam)(Function(M) M.M_UmrIslam)
+        Type(W.TB_JahrInp, "1445")
+        W.LB_Monate.SelectedIndex = 8
+        W.LB_Tage.SelectedIndex = 0
+        Assert.Equal("11. März 2024", W.TB_DatOut.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UmrFRK_FirstDayOfTheRepublic()
+        Dim W = Open(Of UmrFRK)(Function(M) M.M_UmrFRK)
+        W.LB_Jahre.SelectedIndex = 0
+        W.LB_Monate.SelectedIndex = 0
+        W.LB_Tage.SelectedIndex = 0
+        Assert.Equal("22. September 1792", W.TB_DatOut.Text)
+        Assert.Equal("1. Vendémiaire 1", W.TB_DatOutG.Text)
+    End Sub
+
+    <Fact>
+    Public Sub Osterdatum_BothCalendars()
+        Dim W = Open(Of Osterdatum)(Function(M) M.M_Ostern)
+        Type(W.TB_JahrInp, "2024")
+        Assert.Equal("31. März", W.TB_GregOut.Text.Trim())
+        Assert.Equal("22. April", W.TB_JulOut.Text.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub OrthoOstern_2024()
+        Dim W = Open(Of OrthoOstern)(Function(M) M.M_OrthoOstern)
+        Type(W.TB_JahrInp, "2024")
+        Assert.Equal("5. Mai", W.TB_GregOut.Text.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub Pessach_2024()
+        Dim W = Open(Of Pessach)(Function(M) M.M_Pessach)
+        Type(W.TB_JahrInp, "2024")
+        Assert.Equal("23. April 2024", W.TB_GregOut.Text.Trim())
+    End Sub
+
+    <Fact>
+    Public Sub RamadanC_2024()
+        Dim W = Open(Of RamadanC)(Function(M) M.M_Ramadan)
+        Type(W.TB_JahrInp, "2024")
+        Assert.Equal("11. Mrz 2024", W.TB_GregOut.Text.Trim())
+        Assert.Equal("Das ist ein Montag.", W.LB_WochTag.Text)
+    End Sub
+
+    <Fact>
+    Public Sub YearInput_EmptyOrOutOfRange_Reported()
+        Dim O = Open(Of Osterdatum)(Function(M) M.M_Ostern)
+        Type(O.TB_JahrInp, "")
+        Assert.Equal(M0Common.ErrStatusColor, O.L_Status.BackColor)
+        Dim J = Open(Of UmrJul)(Function(M) M.M_UmrJul)
+        Type(J.TB_JahrInp, "5000")
+        Assert.Equal(C_ErrJahrInp & C_Err40, J.L_Status.Text)
+        Dim R = Open(Of RamadanC)(Function(M) M.M_Ramadan)
+        Type(R.TB_JahrInp, "abc")
+        Assert.Equal(M0Common.ErrStatusColor, R.L_Status.BackColor)
+    End Sub
+
+    <Fact>
+    Public Sub UmrJul_Julian4October1582_ReportedNotClosed()
+        Dim W = Open(Of UmrJul)(Function(M) M.M_UmrJul)
+        W.BN_Julian.PerformClick()
+        Type(W.TB_JahrInp, "1582")
+        W.LB_Tage.SelectedIndex = 3
+        W.LB_Monate.SelectedIndex = 9
+        Assert.False(W.IsDisposed)
+        Assert.Equal(C_ErrDatum & C_Err17, W.L_Status.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UmrJued_GregorianSwitchBefore5343_ReportedNotClosed()
+        Dim W = Open(Of UmrJued)(Function(M) M.M_UmrJued)
+        W.BN_Julian.PerformClick()
+        Type(W.TB_JahrInp, "4161")
+        W.LB_Monate.SelectedIndex = 0
+        W.LB_Tage.SelectedIndex = 0
+        W.BN_Gregor.PerformClick()
+        Assert.False(W.IsDisposed)
+        Assert.Equal(C_ErrDatum & C_Err23, W.L_Status.Text)
+        Assert.Contains("19. Tishri 5343", W.L_Status.Text)
+    End Sub
+
+    <Fact>
+    Public Sub UmrIslam_DayBeforeHijra_ReportsHijraLimit()
+        Dim W = Open(Of UmrIslam)(Function(M) M.M_UmrIslam)
+        W.BN_Julian.PerformClick()
+        Type(W.TB_JahrInpG, "623")
+        W.LB_MonateG.SelectedIndex = 6
+        W.LB_TageG.SelectedIndex = 19
+        Type(W.TB_JahrInpG, "622")
+        Assert.Equal("", W.L_Status.Text)
+        W.LB_TageG.SelectedIndex = 0
+        Assert.Equal(C_ErrDatum & C_Err19, W.L_Status.Text)
+    End Sub
+
+End Class
