@@ -247,7 +247,7 @@ Public Class TagesInfos
         While (IDX2 <= LB_KathProt.Items.Count - 1) And _
           (Festname.Substring(5, 3) = MonatsName)
           Festname = LB_KathProt.Items.Item(IDX2).ToString()
-          If Festname.Substring(1, 2) = TagStr Then
+          If Festname.Substring(1, 2) = TagStr And Festname.Substring(5, 3) = MonatsName Then
             'Tag gefunden
             If Festname.Substring(9, 2) <> WoTagKurz Then
               InternErr(Me, C_Err01, TI_Err02, TI_Err03, False)
@@ -289,7 +289,7 @@ Public Class TagesInfos
         While (IDX2 <= LB_KathProt.Items.Count - 1) And _
           (Festname.Substring(5, 3) = MonatsName)
           Festname = LB_KathProt.Items.Item(IDX2).ToString()
-          If Festname.Substring(1, 2) = TagStr Then
+          If Festname.Substring(1, 2) = TagStr And Festname.Substring(5, 3) = MonatsName Then
             'Tag gefunden
             If Festname.Substring(9, 2) <> WoTagKurz Then
               InternErr(Me, C_Err01, TI_Err02, TI_Err04, False)

@@ -130,9 +130,8 @@ Partial Public Module HeiligeLexDLL
                             GoTo GotIt
                         End If
                     Next
-                    ' Months after the start month are scanned from entry 1, so their entry 0
-                    ' is never matched by this search.
-                    strt = 1
+                    ' Months after the start month are scanned from their first entry, 0.
+                    strt = 0
                 Next
             End If
 
