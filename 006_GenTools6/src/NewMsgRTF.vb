@@ -80,10 +80,9 @@ Public Class NewMsgRTF
     If (Not DLLDownObj.DownloadFileWithProgress(DLLDownObj.UrlRoot + DLLDownObj.DownloadFileName(), _
                                                 DLLDownObj.DownLoc + DLLDownObj.DownloadFileName())) Then
       ' On failure the form closes and the download location is removed. Exit Sub then skips
-      ' LoadFile on the disposed form.
+      ' LoadFile.
       Me.Close()
       DLLDownObj.DelGT6DownLoc()
-      Me.Dispose()
       Exit Sub
     End If
 
