@@ -4,11 +4,7 @@ Imports GenTools6.M0Strings
 ''' <summary>Berechnungen menu (dates, meridians, Roman numerals, sun, moon, Soundex): one test a job,
 ''' the error paths, the mended slips.</summary>
 Public Class CalculationTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub DatumRueck_DatePlusAndMinusAge()

@@ -2,11 +2,7 @@ Imports GenTools6
 
 ''' <summary>Kalender menu and the medieval calendar: one test a job, the error paths, the mended slips.</summary>
 Public Class CalendarTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub WeltJahrKal_YearDrawnGregorian()

@@ -3,11 +3,7 @@ Imports GenTools6.M0Strings
 
 ''' <summary>Kalend.-Umr. and Feste menus: one test a job, the error paths, the mended slips.</summary>
 Public Class ConversionTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub UmrJul_GregorianToJulian()

@@ -2,11 +2,7 @@ Imports GenTools6
 
 ''' <summary>Extra menu and the coat-of-arms hint of the main window.</summary>
 Public Class ExtrasTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub AboutBox_ShowsProductAndVersion()

@@ -3,11 +3,7 @@ Imports GenTools6.M0Strings
 
 ''' <summary>Wissen menu lexicons: old German terms, Latin terms, Latin place names.</summary>
 Public Class LexiconTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub AltDeu_FindsTermsByTheirStart_UmlautUnderItsBaseLetter()

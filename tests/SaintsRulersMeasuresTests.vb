@@ -3,11 +3,7 @@ Imports GenTools6.M0Strings
 
 ''' <summary>Saints' calendar and search, rulers, measures and weights, all about one day.</summary>
 Public Class SaintsRulersMeasuresTests
-    Implements IDisposable
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        CloseOthers()
-    End Sub
+    Inherits WindowTests
 
     <Fact>
     Public Sub HeiligenKal_MonthListInDateAndNameOrder_WithDiocesesAndMovedFeast()

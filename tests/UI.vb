@@ -86,3 +86,13 @@ Public Module UI
     End Sub
 
 End Module
+
+''' <summary>Base of the test classes that open windows: closes them after each test.</summary>
+Public MustInherit Class WindowTests
+    Implements IDisposable
+
+    Public Overridable Sub Dispose() Implements IDisposable.Dispose
+        CloseOthers()
+    End Sub
+
+End Class

@@ -8,7 +8,7 @@ Imports GenTools6
 ''' the program reaches as its web proxy (its own update URL stays as it is).
 ''' </summary>
 Public Class UpdateTests
-    Implements IDisposable
+    Inherits WindowTests
 
     Private ReadOnly Server As Process
 
@@ -19,10 +19,10 @@ Public Class UpdateTests
         WebRequest.DefaultWebProxy = New WebProxy("127.0.0.1", CInt(Server.StandardOutput.ReadLine()))
     End Sub
 
-    Public Sub Dispose() Implements IDisposable.Dispose
+    Public Overrides Sub Dispose()
         WebRequest.DefaultWebProxy = Nothing
         Server.Kill()
-        CloseOthers()
+        MyBase.Dispose()
     End Sub
 
     <Fact>
