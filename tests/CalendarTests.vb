@@ -88,7 +88,7 @@ Public Class CalendarTests
         ' Slip: golden number 13 (1247) has a second new moon on 31 December.
         Type(W.TB_JahrInp, "1247")
         Type(W.TB_MonatInp, "12")
-        Assert.Equal("2", W.TB_Neumond1.Text)
+        Assert.Equal("1", W.TB_Neumond1.Text)
         Assert.Equal("31", W.TB_NeuMond2.Text)
     End Sub
 

@@ -282,7 +282,7 @@ Public Module CalendarDLL
         NeuMoZy19(12, 8) = 409
         NeuMoZy19(12, 9) = 310
         NeuMoZy19(12, 10) = 211
-        NeuMoZy19(12, 11) = 212
+        NeuMoZy19(12, 11) = 112
         NeuMoZy19(12, 12) = 3112
         NeuMoZy19(13, 0) = 3001
         NeuMoZy19(13, 1) = 2802
@@ -2652,7 +2652,7 @@ cont3:
     Private Function Delta_Sun() As Double
         '  Deklination der Sonne
         Dim Umm, del1, del2, del3 As Double
-        Umm = Math.Sin(LambdaSun()) * Math.Sin(LambdaSun()) * Math.Sin(LambdaSun())
+        Umm = Math.Sin(GrdToRad * LambdaSun()) * Math.Sin(GrdToRad * LambdaSun()) * Math.Sin(GrdToRad * LambdaSun())
         del1 = D1 * Math.Sin(GrdToRad * LambdaSun())
         del2 = D3 * Umm
         del3 = D5 * Umm * Math.Sin(GrdToRad * LambdaSun()) * Math.Sin(GrdToRad * LambdaSun())
@@ -2720,7 +2720,7 @@ cont3:
         Jahrdivi = CInt(Math.Floor((BTage - 122.1) / 365.25))
         IJahr = CInt(Math.Floor(365.25 * Jahrdivi))
         II = CInt(Math.Floor((BTage - IJahr) / 30.6001))
-        aTag = CShort(BTage - IJahr - Int(30.6001 * II) + Rest)
+        aTag = CShort(Int(BTage - IJahr - Int(30.6001 * II) + Rest))
         ' II counts March as 4 through January as 14 and February as 15. January and February
         ' belong to the following year, hence 4715 instead of 4716.
         If II < 14 Then aMonat = CShort(II - 1)
