@@ -135,6 +135,8 @@ Ende:
 
         Public Function DownloadFileWithProgress(ByVal URL As String, ByVal Location As String) As Boolean
             Dim SaveStream As FileStream = Nothing
+            Dim objResp As WebResponse = Nothing
+            Dim RespStream As Stream = Nothing
             Try
                 Dim Buffer(256) As Byte
                 Dim BytesRead As Integer
@@ -143,10 +145,10 @@ Ende:
                 SaveStream = New FileStream(Location, FileMode.Create, FileAccess.Write)
 
                 Dim objReq As WebRequest = WebRequest.Create(URL)
-                Dim objResp As WebResponse = objReq.GetResponse
+                objResp = objReq.GetResponse
 
                 RaiseEvent FileDownloadSizeObtained(objResp.ContentLength)
-                Dim RespStream As Stream = objResp.GetResponseStream
+                RespStream = objResp.GetResponseStream
                 Do
                     BytesRead = RespStream.Read(Buffer, 0, 256)
                     SaveStream.Write(Buffer, 0, BytesRead)
@@ -169,6 +171,12 @@ Ende:
                 If Not SaveStream Is Nothing Then
                     SaveStream.Close()
                     SaveStream = Nothing
+                End If
+                If Not RespStream Is Nothing Then
+                    RespStream.Close()
+                End If
+                If Not objResp Is Nothing Then
+                    objResp.Close()
                 End If
                 RaiseEvent FileDownloadFailed(ex)
                 Return False
@@ -202,6 +210,7 @@ Ende:
                     Result = (Size / MbSize / KbSize).ToString("N") & " GB"
                     Exit Try
                 End If
+                Result = (Size / MbSize / KbSize).ToString("N") & " GB"
             Catch ex As Exception
                 Result = Size.ToString
             End Try
