@@ -117,6 +117,9 @@ Public Class AltDeu
         Loop
         If AnzEinträge = 0 Then 'no data found
             LB_BezAlt.Items.Add(C_Nil)
+            LB_BezHeut.Items.Add("")
+            LB_BemAlt.Items.Add("")
+            LB_BemHeut.Items.Add("")
         Else 'data was found
             LB_BezAlt.SelectedIndex = 0      '  point to the first list box entry  
             LB_BezHeut.SelectedIndex = 0
@@ -150,6 +153,7 @@ Public Class AltDeu
 
     Private Sub LB_BezAlt_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_BezAlt.SelectedIndexChanged
 
+        If LB_BezAlt.SelectedIndex < 0 Then Exit Sub
         If Not NameIO Then 'if name is not valid display error message
             UserErr(L_Status, C_ErrNoEnterKey, "", 0)
             ' Snaps back to the last accepted row.
@@ -166,6 +170,7 @@ Public Class AltDeu
     End Sub
 
     Private Sub LB_BezHeut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_BezHeut.SelectedIndexChanged
+        If LB_BezHeut.SelectedIndex < 0 Then Exit Sub
         If Not NameIO Then 'if name is not valid display error message
             UserErr(L_Status, C_ErrNoEnterKey, "", 0)
             LB_BezHeut.SelectedIndex = IxHeut
@@ -186,6 +191,7 @@ Public Class AltDeu
     Private Sub InDieZwischenablageKopierenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles InDieZwischenablageKopierenToolStripMenuItem.Click
         ' IxAlt and IxHeut are kept equal by the selection handlers, so both halves of the copied
         ' text come from one entry.
+        If IxAlt >= LB_BemAlt.Items.Count Then Exit Sub
         AltDeutschToClipBoard(LB_BezAlt.Items.Item(IxAlt).ToString(), LB_BezHeut.Items.Item(IxHeut).ToString(), LB_BemAlt.Items.Item(IxAlt).ToString(), LB_BemHeut.Items.Item(IxHeut).ToString()) 'create string to copy to clip board and push to clipboard
     End Sub
 
