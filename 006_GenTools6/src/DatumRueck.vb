@@ -526,7 +526,7 @@ Public Class DatumRueck
         Dim JGTMJ2 As Integer
         Dim JGTMJ3 As Integer
         Dim Einstyp As Integer
-        Dim Tag1, Tag3 As Short
+        Dim Tag3 As Short
         Dim Monat2, Tag2, Jahr2 As Short
 
         TB_AlterPlusOut.Text = "??.??.????"
@@ -551,11 +551,10 @@ Public Class DatumRueck
 
         Jahr2 = CShort(Jahr2 + JahrInA)
         ' 4. Sonderfall Februar -28,29 dann 29,30
-        If Tag2 = 29 And Monat2 = 2 And TagInA = 0 And MonatInA = 0 Then
-            Tag1 = DllObj.JuGrMonatsTage(2, JahrIn, JulGreg)
+        If Tag2 = 29 And Monat2 = 2 Then
             Tag3 = DllObj.JuGrMonatsTage(Monat2, Jahr2, JulGreg)
 
-            If Tag3 = 28 And Tag1 = 29 Then
+            If Tag3 = 28 Then
                 Tag2 = 28
             End If
         End If
@@ -582,11 +581,10 @@ Public Class DatumRueck
         DatIntToTMJ(JGTMJ3, Tag2, Monat2, Jahr2)
         Jahr2 = CShort(Jahr2 - JahrInA)
         '4. Sonderfall
-        If Tag2 = 29 And Monat2 = 2 And TagInA = 0 And MonatInA = 0 Then
-            Tag1 = DllObj.JuGrMonatsTage(2, JahrIn, JulGreg)
+        If Tag2 = 29 And Monat2 = 2 Then
             Tag3 = DllObj.JuGrMonatsTage(Monat2, Jahr2, JulGreg)
 
-            If Tag3 = 28 And Tag1 = 29 Then
+            If Tag3 = 28 Then
                 Tag2 = 28
             End If
         End If
@@ -722,6 +720,14 @@ Public Class DatumRueck
             MonatT1 = DllObj.JuGrMonatsTage(Monat2, Jahr2, JulGreg)
             MonatT2 = CShort(TagInA - TagIn)      'Monatsbildung über Monatstage des Vormonates
             MonatT2 = CShort(MonatT1 - MonatT2)
+            If MonatT2 <= 0 Then
+                Monat2 = CShort(Monat2 - 1)
+                If Monat2 <= 0 Then
+                    Monat2 = 12
+                    Jahr2 = CShort(Jahr2 - 1)
+                End If
+                MonatT2 = CShort(MonatT2 + DllObj.JuGrMonatsTage(Monat2, Jahr2, JulGreg))
+            End If
             Monat2 = CShort(Monat2 - MonatInA)
             If Monat2 <= 0 Then
                 Monat2 = CShort(Monat2 + 12)
