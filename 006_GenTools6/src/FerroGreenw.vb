@@ -139,8 +139,9 @@ Public Class FerroGreenw
                 GradIn = CShort(Int(CType(TB_InpGrad.Text, Single)))
                 TB_InpGrad.Text = GradIn.ToString
                 ' The truncated value is written back before the check, so a rejected value stays
-                ' visible and isGrad keeps its earlier state.
+                ' visible and isGrad is cleared until a valid value is confirmed.
                 If GradIn < 0 Or GradIn >= 180 Then
+                    isGrad = False
                     M0Common.UserErr(L_Status, M0Strings.C_ErrInp, M0Strings.C_ErrBadGrad, 0)
                     Exit Sub
                 End If
@@ -163,6 +164,7 @@ Public Class FerroGreenw
                 MinIn = CShort(Int(CType(TB_InpMin.Text, Single)))
                 TB_InpMin.Text = MinIn.ToString
                 If MinIn < 0 Or MinIn > 59 Then
+                    isMin = False
                     M0Common.UserErr(L_Status, M0Strings.C_ErrInp, M0Strings.C_ErrBadMin, 0)
                     Exit Sub
                 End If
@@ -184,14 +186,15 @@ Public Class FerroGreenw
         If (e.KeyValue = 13) Then
             Dim TBSek As String
             TBSek = TB_InpSek.Text
-            ' A dot is turned into a comma before CType parses with the current culture, so
-            ' comma-decimal settings accept both marks.
-            TBSek = TBSek.Replace(".", ",")
+            ' Dot and comma are turned into the current culture's decimal mark before CType
+            ' parses with the current culture, so both marks are accepted.
+            TBSek = TBSek.Replace(",", ".").Replace(".", System.Globalization.CultureInfo.CurrentCulture.NumberFormat.NumberDecimalSeparator)
             Try
                 SekIn = CType(TBSek, Double)
                 ' The range check runs before rounding, so 59.994 passes and is shown as 59.99,
                 ' while 59.995 is rejected.
                 If SekIn < 0 Or SekIn > 59.99 Then
+                    isSek = False
                     M0Common.UserErr(L_Status, M0Strings.C_ErrInp, M0Strings.C_ErrBadSek, 0)
                     Exit Sub
                 End If
