@@ -208,6 +208,7 @@ Public Class HeiligenKal
     Handles LB_HeiligenLBox.SelectedIndexChanged
         Dim Bemerkung As String = ""
         Dim SelectIx As Short = CShort(LB_HeiligenLBox.SelectedIndex)
+        If SelectIx < 0 Then Exit Sub
         HeilLine = LB_HeiligenLBox.Items(SelectIx).ToString
         OnClick_Heiligenzeile(ListArt, HeilLine, Bemerkung)
         TB_Bemerkungen.Text = Bemerkung
