@@ -253,6 +253,7 @@ Public Class Herrscher
     Private Sub LB_HerrschNamen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_HerrschNamen.SelectedIndexChanged
         Dim EDkt As String
         TB_Bemerk.Text = ""
+        If LB_HerrschNamen.SelectedIndex < 0 Then Exit Sub
         EDkt = LB_HerrschNamen.Items(LB_HerrschNamen.SelectedIndex).ToString
         ' A $ at index 0 is not treated as a marker. Text before the first $ must not contain a $,
         ' or the remark would be cut at the wrong place.
