@@ -85,9 +85,9 @@ Public Class IslamKalMon
         ' of reporting an invalid year.
         JahrInValid = True      'Flag
 
-        ' --- Listbox aufsetzen, SelectedIndex = 0
+        ' --- Listbox aufsetzen, SelectedIndex = heutiger Monat
         ' --- --- SelectionMode: Einstellung im Designer !
-        LB_Monate.SelectedIndex = 0
+        LB_Monate.SelectedIndex = MonatIn - 1
         ' --- Monatsdefinition 
         Xcoord1 = X11024K        'Mitte der Spalte 1, 1024-768 Format
         Xcoord2 = X21024K        'Mitte der Spalte 2, 1024-768 Format
@@ -222,9 +222,9 @@ Public Class IslamKalMon
         ' The weekday is taken for day 1 of the month, because the sheet always starts at day 1.
         GregWochTag = CShort(DLLObj.JuGrWochenTag(JuGrJahr * 10000 + JuGrMon * 100 + 1, JulGreg))
         GregTage = CShort(DLLObj.JuGrMonatsTage(JuGrMon, JuGrJahr, JulGreg))
-        ' For an Islamic month starting on the 20th of a 31-day month, ATag is 20 and ETag is 20 +
-        ' 31 - 1 = 50.
-        ETag = CShort((JuGrTag + GregTage) - 1)
+        ' For a 30-day Islamic month starting on the 20th of a 31-day month, ATag is 20 and ETag is
+        ' 20 + 30 - 1 = 49. ETag stops at the Islamic month's last day.
+        ETag = CShort(Math.Min(JuGrTag + GregTage - 1, JuGrTag + TageImMonat - 1))
         ATag = JuGrTag
         M0Monatsblatt.CalSheet(KalBlatt, GregWochTag, GregTage, ATag, ETag, Xcoord1, Ycoord1, Me.BackColor, Color.Khaki, Color.White, 0, False, M0Common.theFont)
         ' Month names are indexed from 0.
@@ -234,7 +234,7 @@ Public Class IslamKalMon
         ' TagRest is the number of Islamic days that spill into the next month. For example, a
         ' 30-day month starting on the 20th of a 31-day month gives 30 - (31 - 20) - 1 = 18. A
         ' 29-day month starting on the 3rd gives 0, so no second sheet is needed.
-        If TagRest = 0 Then Exit Sub        ' Fertig, letzter Monatstag
+        If TagRest <= 0 Then Exit Sub        ' Fertig, letzter Monatstag
         ' --- Ueberhangtage deklarieren, im folg. Monat:
         Dim Mon1 As Short
 
@@ -266,7 +266,7 @@ Public Class IslamKalMon
         ' WochTag1 is (day count + 2) Mod 7 from CalcAndPaint, with 0 = Monday.
         M0Monatsblatt.CalSheet(KalBlatt, WochTag1, TageImMonat, 1, TageImMonat, Xcoordf, Ycoordf, Me.BackColor, Color.Khaki, Color.Beige, 3, False, M0Common.theFont)
         M0Monatsblatt.CalSheet(KalBlatt, GregWochTag, GregTage, ATag, ETag, Xcoord1, Ycoord1, Me.BackColor, Color.Khaki, Color.White, 0, False, M0Common.theFont)
-        M0Monatsblatt.CalSheet(KalBlatt, GregWochTag2, GregTage2, 1, TagRest, Xcoord2, Ycoord2, Me.BackColor, Color.Khaki, Color.White, 0, False, M0Common.theFont)
+        If TagRest > 0 Then M0Monatsblatt.CalSheet(KalBlatt, GregWochTag2, GregTage2, 1, TagRest, Xcoord2, Ycoord2, Me.BackColor, Color.Khaki, Color.White, 0, False, M0Common.theFont)
     End Sub
 
     Private Sub BN_Gregor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BN_Gregor.Click
@@ -342,6 +342,10 @@ Public Class IslamKalMon
         MonatIn = CShort(LB_Monate.SelectedIndex + 1)
         If JahrInValid = False Then
             M0Common.UserErr(L_Status, M0Strings.C_ErrInvalidYear, "", 0)
+            Exit Sub
+        End If
+        If JulGreg = False And JahrIn < M0Common.IslGregBeg Then
+            M0Common.UserErr(L_Status, M0Strings.C_ErrJahrInp, M0Strings.C_Err12, 0)
             Exit Sub
         End If
         ClearAll()
