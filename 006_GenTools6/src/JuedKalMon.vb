@@ -240,11 +240,12 @@ Public Class JuedKalMon
 
         Dim DatumStr As String
         ' Encodes day 1 of month 1 of JahrIn, e.g. year 5784 gives 57840101.
-        DatumStr = DatIntToStr(DLLObj.JuedToJuGr(JahrIn * 10000 + 1 * 100 + 1, JulGreg), 1)
-        If DatumStr < 0 Then
-            InternErr(Me, C_Err01, C_Err42, "JuedToJuGr:  " & DatumStr.ToString & " [OutJuGr1Jan]", False)
+        Dim DatumInt As Integer = DLLObj.JuedToJuGr(JahrIn * 10000 + 1 * 100 + 1, JulGreg)
+        If DatumInt < 0 Then
+            InternErr(Me, C_Err01, C_Err42, "JuedToJuGr:  " & DatumInt.ToString & " [OutJuGr1Jan]", False)
             Exit Sub
         End If
+        DatumStr = DatIntToStr(DatumInt, 1)
 
         JuedBegInChr = DLLObj.JuedToJuGr(JahrIn * 10000 + MonatSelect * 100 + 1, JulGreg)
         If JuedBegInChr < 0 Then
@@ -285,7 +286,7 @@ Public Class JuedKalMon
         ' Wieviele Tage dauert der aktuelle Monat?
         GregTage = DLLObj.JuGrMonatsTage(JGMonat, JGJahr, JulGreg)
 
-        ETag = JGTag + GregTage - 1
+        ETag = Math.Min(JGTag + GregTage - 1, JGTag + TageImMonat - 1)
         ATag = JGTag
 
         'Rahmen von 0 fängt den Fehler, daß Kalendarien zwei Datumszahlen auf einem Feld haben können.
@@ -299,7 +300,7 @@ Public Class JuedKalMon
 
 
         'TagRest gibt den Anteil des Gregorianischen Folgemonats am Jüdischen Monat.
-        TagRest = TageImMonat - (GregTage - JGTag) - 1
+        TagRest = Math.Max(0, TageImMonat - (GregTage - JGTag) - 1)
 
         ' TagRest counts the Jewish days that fall into the next civil month. Example: a 30-day
         ' Jewish month starting on day 16 of a 30-day civil month covers 15 days there, so TagRest
@@ -374,6 +375,10 @@ Public Class JuedKalMon
 
         If Not JahrInValid Then
             UserErr(L_Status, C_ErrInvalidYear, "", 0)
+            Exit Sub
+        End If
+        If JulGreg = False And JahrIn <= Jued1582 Then
+            UserErr(L_Status, C_ErrJahrInp, JU_ErrGregJahr, 0)
             Exit Sub
         End If
 
