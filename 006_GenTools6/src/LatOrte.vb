@@ -128,6 +128,7 @@ Public Class LatOrte
     '------------------------------------------------------------------------------------
     Private Sub LB_BezDeu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LB_BezDeu.SelectedIndexChanged
         IxSel = LB_BezDeu.SelectedIndex
+        If IxSel < 0 OrElse IxSel >= LB_BemDeu.Items.Count Then Exit Sub
         LB_BezLat.SelectedIndex = IxSel         'So wird meist die gesamte Liste bewegt und nicht nur die dt. Namen'
         TB_BemDeu.Text = LB_BemDeu.Items(IxSel).ToString    'V2.09
     End Sub
@@ -160,6 +161,7 @@ Public Class LatOrte
             i = DLLObj.MGetLatOrte(j, Buch, String1, True, LatW, String3, Quer, String4, NYI)
             If i = 2 Then InternErr(Me, C_Err01, C_Err04, "02", False) ' Systemfehler          'V2.21
             If i = 1 Then InternErr(Me, C_Err01, C_Err04, "01", False) ' Systemfehler          'V2.21
+            If i <> 0 Then finis = True
             If i = 0 Then
                 If Quer = String2 Then Exit Do
                 LB_SynoList.Items.Add(Quer)
@@ -182,6 +184,7 @@ Public Class LatOrte
     Private Sub InDieZwischenablageKopierenToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles InDieZwischenablageKopierenToolStripMenuItem.Click
         ' IxSel holds the last index selected in either list, so the Latin and German entries
         ' copied always belong together.
+        If IxSel < 0 OrElse IxSel >= LB_BezDeu.Items.Count Then Exit Sub
         LatOrteToClipBoard(LB_BezLat.Items(IxSel).ToString, LB_BezDeu.Items(IxSel).ToString, LB_SynoList, TB_BemDeu.Text)
     End Sub
     '------------------------------------------------------------------------------------
