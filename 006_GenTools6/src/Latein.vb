@@ -157,6 +157,7 @@ Public Class Latein
     Private Sub LB_BezDeu_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) _
                                                Handles LB_BezDeu.SelectedIndexChanged
         IxSel = CShort(Me.LB_BezDeu.SelectedIndex)  'Index des in LB_Bel ausgewählten Eintrags
+        If IxSel < 0 OrElse IxSel >= LB_BemDeu.Items.Count Then Exit Sub
         TB_BemDeu.Text = LB_BemDeu.Items(IxSel).ToString
         LB_BezLat.SelectedIndex = IxSel
         L_Index.Text = (Ix - LB_BezDeu.Items.Count + IxSel + 1S).ToString
