@@ -551,9 +551,12 @@ Public Module M0Common
         Dim GTversion As String
 
 
-        ' The version is split like a date, so it must read "a.b.c" with three Short parts. On
-        ' failure the message is shown and the parts parsed so far, or 0, are still formatted.
-        If ZerlDatumString(VersionTime, Maj, Min, Bl) < 0 Then _
+        ' The first three parts of the version are split like a date, so they must read "a.b.c"
+        ' with three Short parts. On failure the message is shown and the parts parsed so far, or
+        ' 0, are still formatted.
+        Dim Teile() As String = VersionTime.Split("."c)
+        Dim VersionKurz As String = If(Teile.Length > 3, String.Join(".", Teile, 0, 3), VersionTime)
+        If ZerlDatumString(VersionKurz, Maj, Min, Bl) < 0 Then _
            MsgBox(VersionTime & " kann nicht entschlüsselt werden.", _
                       MsgBoxStyle.Critical, "Fehlerhafte Versionsnummer")
         ' Min and Bl are joined without a dot: "6.1.5" becomes "6.15".
