@@ -54,6 +54,7 @@ Public Module M0FRKMonatsblatt
             '
             Call M0Monatsblatt.CalSheet(GraphObj, WoTag, Tage, 1, Tage, xLU, yLU, _
                       BGColor, HeadColor, FieldColor, 1, False, XFont)
+            DisposeAll(BGBrush, FieldBrush, HeadBrush, ActivBrush, FesttagBrush, GrayFieldBrush, Pen1, Pen2, Pen3)
             Exit Sub
         End If
 
@@ -64,7 +65,10 @@ Public Module M0FRKMonatsblatt
         '
         If Tage < 0 Then Tage = 1
         ' A negative day count has already been raised to one day. Zero days draws nothing at all.
-        If Tage = 0 Then Exit Sub
+        If Tage = 0 Then
+            DisposeAll(BGBrush, FieldBrush, HeadBrush, ActivBrush, FesttagBrush, GrayFieldBrush, Pen1, Pen2, Pen3, Font)
+            Exit Sub
+        End If
         ' Everything below, including the outer frame drawn at yLU+0, sits one pixel lower than
         ' the passed top.
         yLU = CShort(yLU + 1)
@@ -150,6 +154,13 @@ Public Module M0FRKMonatsblatt
         ' Außenrand zeichnen
         '
         GraphObj.DrawRectangle(Pen3, xLU + 1, yLU + 0, xField - 4, CShort(yRUNextCol - yLU) - 2)
+        DisposeAll(BGBrush, FieldBrush, HeadBrush, ActivBrush, FesttagBrush, GrayFieldBrush, Pen1, Pen2, Pen3, Font)
+    End Sub
+
+    Private Sub DisposeAll(ByVal ParamArray Items() As System.IDisposable)
+        For Each Item As System.IDisposable In Items
+            If Item IsNot Nothing Then Item.Dispose()
+        Next
     End Sub
 
 End Module
