@@ -1,6 +1,7 @@
 Imports System.Windows.Forms
 Imports System.IO
 Imports System.Runtime.InteropServices
+Imports System.Runtime.CompilerServices
 Imports System.Drawing
 Imports System.Drawing.Graphics
 Imports CalendarDLL.CalendarDLL
@@ -15,10 +16,14 @@ Public Module M0GTInit
     Public ReadOnly M0GTInitVers As String = "2.20"
 
     ''' <summary>
-    ''' This object is created when the module is first accessed, before any check in GenToolsInit
-    ''' has run.
+    ''' This object is created in GenToolsInit, after the file checks have run.
     ''' </summary>
-    Friend DLLObj As Object = New CalFunc
+    Friend DLLObj As Object
+
+    <MethodImpl(MethodImplOptions.NoInlining)> _
+    Private Function CreateDLLObj() As Object
+        Return New CalFunc
+    End Function
     Public Sub GenToolsInit()
 
         Dim RegVers As Version = Environment.Version
@@ -70,6 +75,7 @@ Public Module M0GTInit
         Dim TestGraphix As Graphics = TestButton.CreateGraphics
         Dim DpiX As Short = CShort(TestGraphix.DpiX)
         Dim DpiY As Short = CShort(TestGraphix.DpiY)
+        TestGraphix.Dispose()
         TestButton.Dispose()
         ' Both flags are reset first, and at most one can become True. The checks below end the
         ' program unless one of them is True.
@@ -120,6 +126,7 @@ Public Module M0GTInit
         If Not LatGeoLexInfo.Exists Then Call FileMissingErrorAndTerminate(LatGeoLexDLL)
         If Not MassGewLexInfo.Exists Then Call FileMissingErrorAndTerminate(MassGewLexDLL)
         If Not DownloadInfo.Exists Then Call FileMissingErrorAndTerminate(DownloadDLL)
+        DLLObj = CreateDLLObj()
         '
         ' ---------------------------
         ' alle GenTools6-Einstellungen vornehmen
