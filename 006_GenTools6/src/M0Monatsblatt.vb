@@ -66,6 +66,7 @@ Module M0Monatsblatt
         Dim sp1 As New Pen(Color.Black, 1)                 ' Feine, schwarze Pen
         Dim sp2 As New Pen(Color.Black, 2)                 ' Stärkere, schwarze Pen
         Dim sp3 As New Pen(Color.Black, 3)                 ' Am starkste, schwarze Pen
+        Try
         Dim i, j, k, lc As Short
         Dim X1, X2, Ti, Y1, LastZ As Short
         Dim Day As Short
@@ -206,7 +207,7 @@ Module M0Monatsblatt
         Loop While j <= 5                       ' Hauptschleife <<<<---
         '
         '   .3    Monatsende
-        If i = 6 Then j = j + 1                                 ' letzten WochenTag ausfüllen
+        If i = 6 Or BTag = 0 Then j = j + 1                     ' letzten WochenTag ausfüllen
         '
         '   .4    Monatsende+BTag>0
         If (BTag > 0) And (i < 6) Then                          ' Mont ist schon zu Ende
@@ -251,6 +252,18 @@ Module M0Monatsblatt
             ' Column separators at xLU+1 + i*31 run from the header top down to Y1.
             GraphObj.DrawLine(sp1, xLU + 1 + (i * DayM), yLU + 2, xLU + 1 + (i * DayM), Y1)
         Next
+        Finally
+            mrchObj.Dispose()
+            ssgvBrs.Dispose()
+            ssgfBrs.Dispose()
+            ssghBrs.Dispose()
+            ssBlack.Dispose()
+            ssRedBr.Dispose()
+            ssGrayB.Dispose()
+            sp1.Dispose()
+            sp2.Dispose()
+            sp3.Dispose()
+        End Try
 
     End Sub
 
