@@ -112,21 +112,22 @@ Public Class MassGew
             Handles LB_VonMass.SelectedIndexChanged
 
         SelVonIx = LB_VonMass.SelectedIndex
+        If SelVonIx < 0 Then Exit Sub
         ' In regional mode the lists are unsorted, so the selected index is the table row passed
         ' to the library. Column 2 is the factor and column 1 the unit label.
         If Not MassSort Then
             aStr = DLLObj.MMassGewGetItem(SelKatIx, SelVonIx, 2)
-            ' Factors arrive with a point. CDbl parses by the current culture, and this relies on
-            ' that culture using a comma.
-            aStr = aStr.Replace(".", ",")
-            URFVon = CDbl(aStr)
+            ' Factors arrive with a point and are parsed with the invariant culture, so the
+            ' current culture's decimal mark does not matter.
+            aStr = aStr.Replace(",", ".")
+            URFVon = Double.Parse(aStr, System.Globalization.CultureInfo.InvariantCulture)
             VonMassBez = DLLObj.MMassGewGetItem(SelKatIx, SelVonIx, 1)
         Else
             Zeile = LB_MassTemp.Items(SelVonIx).ToString
-            I = CShort(Zeile.IndexOf("|"c))
+            I = CShort(Zeile.LastIndexOf("|"c))
             aStr = Zeile.Substring(I + 1, Zeile.Length - I - 1)
-            aStr = aStr.Replace(".", ",")
-            URFVon = CDbl(aStr)
+            aStr = aStr.Replace(",", ".")
+            URFVon = Double.Parse(aStr, System.Globalization.CultureInfo.InvariantCulture)
             Zeile = LB_VonMass.Items(SelVonIx).ToString
             I = CShort(Zeile.IndexOf("-"c))
             ' The label is the text before the first hyphen, minus the space in front of it.
@@ -140,17 +141,18 @@ Public Class MassGew
             Handles LB_NachMass.SelectedIndexChanged
 
         SelNachIx = LB_NachMass.SelectedIndex
+        If SelNachIx < 0 Then Exit Sub
         If Not MassSort Then
             aStr = DLLObj.MMassGewGetItem(SelKatIx, SelNachIx, 2)
-            aStr = aStr.Replace(".", ",")
-            URFNach = CDbl(aStr)
+            aStr = aStr.Replace(",", ".")
+            URFNach = Double.Parse(aStr, System.Globalization.CultureInfo.InvariantCulture)
             NachMassBez = DLLObj.MMassGewGetItem(SelKatIx, SelNachIx, 1)
         Else
             Zeile = LB_MassTemp.Items(SelNachIx).ToString
-            I = CShort(Zeile.IndexOf("|"c))
+            I = CShort(Zeile.LastIndexOf("|"c))
             aStr = Zeile.Substring(I + 1, Zeile.Length - I - 1)
-            aStr = aStr.Replace(".", ",")
-            URFNach = CDbl(aStr)
+            aStr = aStr.Replace(",", ".")
+            URFNach = Double.Parse(aStr, System.Globalization.CultureInfo.InvariantCulture)
             Zeile = LB_NachMass.Items(SelNachIx).ToString
             I = CShort(Zeile.IndexOf("-"c))
             NachMassBez = Zeile.Substring(0, I - 1)
@@ -171,7 +173,7 @@ Public Class MassGew
             Z1 = DLLObj.MMassGewGetItem(SelKatIx, N, 2)
             Zeile = NameMass & " - " & TextMass
             LB_VonMass.Items.Add(Zeile)
-            LB_MassTemp.Items.Add(NameMass & "|" & Z1)
+            LB_MassTemp.Items.Add(Zeile & "|" & Z1)
         Next
         LB_NachMass.Sorted = False
         ' Copies the already sorted source rows, so both visible lists share one order with
@@ -231,11 +233,11 @@ Public Class MassGew
             Exit Sub
         End If
         aStr = TB_Input.Text
-        aStr = aStr.Replace(".", ",")
+        aStr = aStr.Replace(",", ".")
         ' A parse failure leaves the previous result shown. Errors raised inside Umrechnen are
         ' caught here too.
         Try
-            WertIn = CDbl(aStr)
+            WertIn = Double.Parse(aStr, System.Globalization.CultureInfo.InvariantCulture)
             Umrechnen(WertIn)
             TB_Input.BackColor = TxtBoxInpColor
         Catch
