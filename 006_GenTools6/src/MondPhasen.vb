@@ -138,6 +138,8 @@ Public Class MondPhasen
         BN_PlusWochen.BackColor = BtnOffColor
         InpDatumAstro = JahrIn + (SuMoTageS(MonatIn - 1) + TagIn) / 366
 
+        L_GregJul.Text = C_KalStil(-JulGreg)
+
         CalcAllMoons(InpDatumAstro)
 
     End Sub
@@ -328,6 +330,7 @@ Public Class MondPhasen
         ' This is the fraction of the day left after the half-day shift. It becomes the time of
         ' day.
         xhilf = Zeit - LTage
+        If xhilf * 1440 + 0.5 >= 1440 Then LTage += 1 : xhilf = 0
         Dim DatumHilf As Integer = DLLObj.JuGrTageDatum(LTage, JulGreg)
         If DatumHilf < 0 Then InternErr(Me, C_Err05, MP_Err06, MP_Err04 + DatumHilf.ToString, False)
 
@@ -340,6 +343,7 @@ Public Class MondPhasen
         xhilf = (xhilf - ZeitInStd) * 60 + 0.5
 
         GanzeMin = Int(xhilf)
+        If GanzeMin = 60 Then GanzeMin = 0 : ZeitInStd += 1
 
         StringD = " " + dhilf
         StringU = " " + ZeitInStd.ToString("00") + ":" + GanzeMin.ToString("00") + MP_Uhr
