@@ -209,7 +209,7 @@ Public Class SunRiseSet
                 MainForm.T_ToolTip.SetToolTip(TB_InpMinL, Hint_FerroGreenwM)
             End If
             If sender Is TB_InpMinB Then
-                MainForm.T_ToolTip.SetToolTip(TB_InpMinB, Hint_FerroGreenwM)
+                MainForm.T_ToolTip.SetToolTip(TB_InpMinB, Hint_SoAufgangBreite)
             End If
             If sender Is TB_InpDatum Then
                 Dim HintVal As String = ""
@@ -353,6 +353,7 @@ Public Class SunRiseSet
 
             ' The longitude degree range is 0 to 179. East or west comes from the check boxes.
             If GradLIn < 0 Or GradLIn >= 180 Then
+                IsGradL = False
                 UserErr(L_Status, C_ErrInp, C_ErrBadGrad, 0)
             Else
                 IsGradL = True
@@ -381,6 +382,7 @@ Public Class SunRiseSet
 
             ' The latitude degree range is 0 to 71. North or south comes from the check boxes.
             If GradBIn < 0 Or GradBIn > 71 Then
+                IsGradB = False
                 UserErr(L_Status, C_ErrInp, C_ErrBadBreite, 0)
             Else
                 IsGradB = True
@@ -410,6 +412,7 @@ Public Class SunRiseSet
 
             ' Minutes must be 0 to 59.
             If MinBIn < 0 Or MinBIn > 59 Then
+                IsMinB = False
                 UserErr(L_Status, C_ErrInp, C_ErrBadMin, 0)
             Else
                 IsMinB = True
@@ -437,6 +440,7 @@ Public Class SunRiseSet
             TB_InpMinL.Text = MinLIn.ToString()
 
             If MinLIn < 0 Or MinLIn > 59 Then
+                IsMinL = False
                 UserErr(L_Status, C_ErrInp, C_ErrBadMin, 0)
             Else
                 IsMinL = True
@@ -504,6 +508,8 @@ Public Class SunRiseSet
             stAufg += 1
             stUnterg += 1
         End If
+        stAufg = (stAufg + 24) Mod 24
+        stUnterg = (stUnterg + 24) Mod 24
 
         ' soft inputs to screen
         ' longitude and latitude in grad and min
