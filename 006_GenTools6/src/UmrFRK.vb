@@ -450,9 +450,14 @@ Public Class UmrFRK
         BN_Julian.BackColor = BtnOffColor
         BN_Gregor.BackColor = BtnOnColor
 
-        ' A failing French date ends the handler here, so the lower panel is not recomputed for
-        ' the new style.
-        If Not CheckOKLim(DatumInt, 0) Then ClearAll(CType(0, Byte)) : Exit Sub
+        ' A failing French date still has the lower panel recomputed for the new style, and
+        ' its message is shown last.
+        If Not CheckOKLim(DatumInt, 0) Then
+            ClearAll(CType(0, Byte))
+            If CheckOKLim(DatumIntG, 1) Then Call CalcJulGregToFRK(DatumIntG) Else ClearAll(CType(1, Byte))
+            Call CheckOKLim(DatumInt, 0)
+            Exit Sub
+        End If
         Call CalcFRKToJulGreg(DatumInt)
 
         If Not CheckOKLim(DatumIntG, 1) Then ClearAll(CType(1, Byte)) : Exit Sub
@@ -476,7 +481,12 @@ Public Class UmrFRK
         BN_Gregor.BackColor = BtnOffColor
         BN_Julian.BackColor = BtnOnColor
 
-        If Not CheckOKLim(DatumInt, 0) Then ClearAll(CType(0, Byte)) : Exit Sub
+        If Not CheckOKLim(DatumInt, 0) Then
+            ClearAll(CType(0, Byte))
+            If CheckOKLim(DatumIntG, 1) Then Call CalcJulGregToFRK(DatumIntG) Else ClearAll(CType(1, Byte))
+            Call CheckOKLim(DatumInt, 0)
+            Exit Sub
+        End If
         Call CalcFRKToJulGreg(DatumInt)
 
         If Not CheckOKLim(DatumIntG, 1) Then ClearAll(CType(1, Byte)) : Exit Sub
