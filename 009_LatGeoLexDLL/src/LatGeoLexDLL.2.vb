@@ -145,10 +145,12 @@ Public Module LatGeoLexDLL
             SrchLen = CShort(SrchStr.Length)
             MatchString = SrchStr.ToUpper
             ' With SynoSw False, one pass over the table ends the search. With SynoSw True, the
-            ' loop leaves only through a match, moving on table by table and wrapping from the
-            ' last table back to A.
+            ' loop leaves through a match or once every table has been visited, moving on table
+            ' by table and wrapping from the last table back to A.
+            Dim s0 As Short = Ix
+            Dim IxStart As Short = IxA
             While True
-                For s = Ix To CShort(Zi - 1)
+                For s = s0 To CShort(Zi - 1)
                     Aktstring = GetInternItem(IxA, s)
                     p = CShort(Aktstring.IndexOf("$"c))
                     ' Only the Latin name, up to the first '$', is compared.
@@ -186,7 +188,9 @@ Public Module LatGeoLexDLL
                 If SynoSw = False Then Exit While 'Entry not found
                 IxA = CShort(IxA + 1)
                 If IxA > (MAnzLatGeoLexTabs - 1) Then IxA = CShort(0)
+                If IxA = IxStart Then Exit While 'all tables searched
                 Zi = AnzEntrs(IxA)
+                s0 = 0
             End While
             Return 1
         End Function
@@ -345,6 +349,7 @@ Public Module LatGeoLexDLL
 
                     Next n
                 End If  'if jX<=Ix!!
+                jX = 0
             Next z 'AnzC
 
             Return 0
