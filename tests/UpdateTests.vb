@@ -47,7 +47,8 @@ Public Class UpdateTests
         AddHandler T.Tick, Sub()
                                For Each F In Application.OpenForms.Cast(Of Form)().ToList()
                                    Dim Msg = TryCast(F, NewMsgRTF)
-                                   If Msg IsNot Nothing AndAlso Msg.P_RTBox.Text <> "" AndAlso Not Seen.Contains(Msg.P_RTBox.Text) Then
+                                   ' The box gets the default cursor once the message is loaded into it.
+                                   If Msg IsNot Nothing AndAlso Msg.P_RTBox.Cursor Is Cursors.Default AndAlso Not Seen.Contains(Msg.P_RTBox.Text) Then
                                        Seen.Add(Msg.P_RTBox.Text)
                                        Msg.CB_UpDateMsg.Checked = True
                                        Msg.BN_Close.PerformClick()
