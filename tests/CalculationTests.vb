@@ -16,6 +16,22 @@ Public Class CalculationTests
     End Sub
 
     <Fact>
+    Public Sub DatumRueck_BorrowsASecondMonth_LeapDayInAnotherYear()
+        Dim W = Open(Of DatumRueck)(Function(M) M.M_DatumRueck)
+        Type(W.TB_Bezugsdatum, "01.03.2023")
+        Type(W.TB_TagIn, "30")
+        Assert.Equal("30. Jan 2023", W.TB_AlterMinusOut.Text)
+        ' Weeks that land on 29 February, shifted into a common year, give 28 February.
+        W.RB_Wochen.Checked = True
+        Type(W.TB_Bezugsdatum, "07.03.2000")
+        Type(W.TB_MonatIn, "1")
+        Type(W.TB_JahrIn, "1")
+        Assert.Equal("28. Feb 1999", W.TB_AlterMinusOut.Text)
+        Type(W.TB_Bezugsdatum, "22.02.2000")
+        Assert.Equal("28. Feb 2001", W.TB_AlterPlusOut.Text)
+    End Sub
+
+    <Fact>
     Public Sub DatPluMiTage_DayNumberAndDifference()
         Dim W = Open(Of DatPluMiTage)(Function(M) M.M_DatPluMiTage)
         Type(W.TB_Dat1Inp, "01.01.2000")
@@ -72,6 +88,9 @@ Public Class CalculationTests
         Assert.Equal("UTC-05", W.L_UTC1.Text)
         Assert.Equal("UTC-05", W.L_UTC2.Text)
         Assert.Equal("04:", W.TB_SoAufg.Text.Substring(0, 3))
+        ' Sunset after midnight UTC shows as 00:xx, not 24:xx.
+        W.LB_Zeitzonen.SelectedIndex = 0
+        Assert.Equal("00:", W.TB_SoUnterg.Text.Substring(0, 3))
     End Sub
 
     <Fact>
@@ -110,6 +129,9 @@ Public Class CalculationTests
         Type(F.TB_InpGrad, "x")
         Assert.Equal(C_ErrInp & C_ErrInvalChar, F.L_Status.Text)
         Type(F.TB_InpGrad, "200")
+        Assert.Equal(C_ErrInp & C_ErrBadGrad, F.L_Status.Text)
+        ' The refused degrees are not converted when a check box changes.
+        F.CB_Paris.Checked = True
         Assert.Equal(C_ErrInp & C_ErrBadGrad, F.L_Status.Text)
         Dim D = Open(Of DatPluMiTage)(Function(M) M.M_DatPluMiTage)
         Type(D.TB_Dat1Inp, "")

@@ -59,14 +59,26 @@ Public Class CalendarTests
         W.LB_Monate.SelectedIndex = 3
         Assert.Equal("Tevet  5787", W.L_JuedMoJahr.Text)
         Assert.Equal("11.12.2026", W.TB_MonBeg.Text.Trim())
+        ' Tevet 5785 ends inside January 2025: no second sheet.
+        Type(W.TB_JahrInp, "5785")
+        Assert.Equal("01.01.2025", W.TB_MonBeg.Text.Trim())
+        Assert.Equal("", W.L_GMon2.Text)
     End Sub
 
     <Fact>
     Public Sub IslamKalMon_MuharramBegins()
         Dim W = Open(Of IslamKalMon)(Function(M) M.M_MoBlattIslam)
+        ' It opens on the current Islamic month.
+        Dim Today = CInt(M0GTInit.DLLObj.JuGrToMoham(Now.Year * 10000 + Now.Month * 100 + Now.Day, False))
+        Assert.Equal(Today \ 100 Mod 100, W.LB_Monate.SelectedIndex + 1)
         Type(W.TB_JahrInp, "1448")
         W.LB_Monate.SelectedIndex = 0
         Assert.Equal("17.06.2026", W.TB_MonBeg.Text.Trim())
+        ' Rajab 1446 ends inside January 2025: no second sheet.
+        Type(W.TB_JahrInp, "1446")
+        W.LB_Monate.SelectedIndex = 6
+        Assert.Equal("01.01.2025", W.TB_MonBeg.Text.Trim())
+        Assert.Equal("", W.L_GMon2.Text)
     End Sub
 
     <Fact>
@@ -108,6 +120,19 @@ Public Class CalendarTests
         Dim A = Open(Of MAKalender)(Function(M) M.M_MAKalender)
         Type(A.TB_JahrInp, "")
         Assert.Equal(M0Common.ErrStatusColor, A.L_Status.BackColor)
+        ' A Julian year too early for the Gregorian view is refused there on choosing a month.
+        Dim Jd = Open(Of JuedKalMon)(Function(M) M.M_MoBlattJued)
+        Jd.BN_Julian.PerformClick()
+        Type(Jd.TB_JahrInp, "5000")
+        Jd.BN_Gregor.PerformClick()
+        Jd.LB_Monate.SelectedIndex = 0
+        Assert.Equal(M0Strings.C_ErrJahrInp & M0Strings.JU_ErrGregJahr, Jd.L_Status.Text)
+        Dim I = Open(Of IslamKalMon)(Function(M) M.M_MoBlattIslam)
+        I.BN_Julian.PerformClick()
+        Type(I.TB_JahrInp, "900")
+        I.BN_Gregor.PerformClick()
+        I.LB_Monate.SelectedIndex = 0
+        Assert.Equal(M0Strings.C_ErrJahrInp & M0Strings.C_Err12, I.L_Status.Text)
     End Sub
 
 End Class

@@ -25,6 +25,9 @@ Public Class LexiconTests
         Assert.Equal({"parochus", "pater", "patrinus"}, Lines(W.LB_BezLat))
         Assert.Equal("Pfarrer", W.LB_BezDeu.Items(0).ToString())
         Assert.Equal("Ortspfarrer", W.TB_BemDeu.Text)
+        ' A cleared selection, as a new search leaves it, is ignored.
+        W.LB_BezDeu.SelectedIndex = -1
+        Assert.Equal("Ortspfarrer", W.TB_BemDeu.Text)
         Assert.Equal("V2.00 [18] P 3.3", W.L_Version.Text)
         Type(W.TB_NameIn, "juvenis")
         Assert.Equal({"iuvenis"}, Lines(W.LB_BezLat))
@@ -56,6 +59,8 @@ Public Class LexiconTests
         Assert.Equal(C_ErrInp & C_ErrInvalChar, A.L_Status.Text)
         Type(A.TB_NameIn, "Xyz")
         Assert.Equal({C_Nil}, Lines(A.LB_BezAlt))
+        A.LB_BezAlt.SelectedIndex = 0
+        Assert.Equal("", A.TB_BemAlt.Text)
         Dim L = Open(Of Latein)(Function(M) M.M_LateinLex)
         Type(L.TB_NameIn, "")
         Assert.Equal(C_ErrEmptyInp, L.L_Status.Text)
@@ -64,6 +69,8 @@ Public Class LexiconTests
         Type(L.TB_NameIn, "quod")
         Assert.Equal({C_Nil}, Lines(L.LB_BezLat))
         Dim G = Open(Of LatOrte)(Function(M) M.M_LatGeo)
+        ' Copying before any search copies nothing.
+        G.InDieZwischenablageKopierenToolStripMenuItem.PerformClick()
         Type(G.TB_NameIn, "")
         Assert.Equal(C_ErrEmptyInp, G.L_Status.Text)
         Type(G.TB_NameIn, "-")

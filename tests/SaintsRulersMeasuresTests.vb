@@ -17,6 +17,8 @@ Public Class SaintsRulersMeasuresTests
         Assert.Contains("A1969:14. Mai", L(2))
         W.LB_HeiligenLBox.SelectedIndex = 2
         Assert.Contains("Durch das Los zum Apostel gewählt", W.TB_Bemerkungen.Text)
+        W.LB_HeiligenLBox.SelectedIndex = -1
+        Assert.Contains("Durch das Los zum Apostel gewählt", W.TB_Bemerkungen.Text)
         W.BN_NamSort.PerformClick()
         Assert.StartsWith(" Ansgar", Lines(W.LB_HeiligenLBox)(0))
     End Sub
@@ -44,6 +46,9 @@ Public Class SaintsRulersMeasuresTests
         Assert.Contains("[Annuario Pontificio]", L(0))
         W.LB_HerrschNamen.SelectedIndex = 0
         Assert.Equal("Gregorianischer Kalender 1582", W.TB_Bemerk.Text)
+        ' A cleared selection, as a new list leaves it, is ignored.
+        W.LB_HerrschNamen.SelectedIndex = -1
+        Assert.Equal("", W.TB_Bemerk.Text)
         W.BN_NamSort.PerformClick()
         Assert.Equal({"Gregor XIII.", "Johannes Paul II.", "Pius IX."},
                      Lines(W.LB_HerrschNamen).Select(Function(S) S.Substring(0, 20).Trim()).ToArray())
