@@ -223,49 +223,48 @@ Public Class FerroGreenw
             WestOstLaenge1 = -WestOstLaenge1
         End If
 
-        Dim relatGr As Double = 0
-        Dim relatPa As Double = 0
+        Dim Laenge1 As Double = 0
+        Dim Laenge2 As Double = 0
 
 
         L_Status.BackColor = SystemColors.Control
         L_Status.Text = ""
 
-        ' Signed longitude, east positive. Despite its name, relatGr holds the first output
-        ' (TB_Output) and relatPa the second. For Greenwich input these are the Ferro and Paris
-        ' values. Each case wraps only in the direction its offset can push, which relies on input
+        ' Signed longitude, east positive. Laenge1 holds the first output (TB_Output) and Laenge2
+        ' the second. For Greenwich input these are the Ferro and Paris values. Each case wraps only in the direction its offset can push, which relies on input
         ' degrees staying below 180. Example: 170° E Greenwich gives 187.67, then -172.33, shown
         ' as 172° 20' W Ferro.
         Select Case InCoord 'Rechenblock
             Case 1 ' Greenwich
-                relatGr = WestOstLaenge1 + FerroLaenge
-                If relatGr >= 180 Then
-                    relatGr = relatGr - 360
+                Laenge1 = WestOstLaenge1 + FerroLaenge
+                If Laenge1 >= 180 Then
+                    Laenge1 = Laenge1 - 360
                 End If
 
-                relatPa = WestOstLaenge1 - ParisLaenge
-                If relatPa <= -180 Then
-                    relatPa = relatPa + 360
+                Laenge2 = WestOstLaenge1 - ParisLaenge
+                If Laenge2 <= -180 Then
+                    Laenge2 = Laenge2 + 360
                 End If
             Case 2 '' Ferro
-                relatGr = WestOstLaenge1 - FerroLaenge
-                If relatGr <= -180 Then
-                    relatGr = relatGr + 360
+                Laenge1 = WestOstLaenge1 - FerroLaenge
+                If Laenge1 <= -180 Then
+                    Laenge1 = Laenge1 + 360
                 End If
 
                 ' Ferro goes to Greenwich first, then Greenwich goes to Paris.
-                relatPa = WestOstLaenge1 - ParisLaenge - FerroLaenge
-                If relatPa <= -180 Then
-                    relatPa = relatPa + 360
+                Laenge2 = WestOstLaenge1 - ParisLaenge - FerroLaenge
+                If Laenge2 <= -180 Then
+                    Laenge2 = Laenge2 + 360
                 End If
             Case 3 '' Paris
-                relatGr = WestOstLaenge1 + ParisLaenge
-                If relatGr >= 180 Then
-                    relatGr = relatGr - 360
+                Laenge1 = WestOstLaenge1 + ParisLaenge
+                If Laenge1 >= 180 Then
+                    Laenge1 = Laenge1 - 360
                 End If
 
-                relatPa = WestOstLaenge1 + ParisLaenge + FerroLaenge
-                If relatPa >= 180 Then
-                    relatPa = relatPa - 360
+                Laenge2 = WestOstLaenge1 + ParisLaenge + FerroLaenge
+                If Laenge2 >= 180 Then
+                    Laenge2 = Laenge2 - 360
                 End If
         End Select
 
@@ -292,48 +291,46 @@ Public Class FerroGreenw
 
         ' From here on only the magnitude is kept and the sign becomes the east/west label.
         ' Because of this, Fix and Int give the same result below.
-        If relatGr < 0 Then
-            relatGr = -relatGr
+        If Laenge1 < 0 Then
+            Laenge1 = -Laenge1
             L_WestOstLaenge.Text = M0Strings.FG_WestLaenge
         Else
             L_WestOstLaenge.Text = M0Strings.FG_OstLaenge
         End If
 
-        If relatPa < 0 Then
-            relatPa = -relatPa
+        If Laenge2 < 0 Then
+            Laenge2 = -Laenge2
             L_WestOstLaenge2.Text = M0Strings.FG_WestLaenge
         Else
             L_WestOstLaenge2.Text = M0Strings.FG_OstLaenge
         End If
 
 
-        Dim sdeggss As Short 'sdeggss  Grad
-        Dim DegG, DegM As Short
-        Dim DegS As Double
+        Dim Grad As Short
+        Dim Minuten As Short
+        Dim Sekunden As Double
 
-        ' DegG holds minutes and DegS holds seconds, both taken from the fraction of the degree.
-        sdeggss = CShort(Fix(relatGr))                ' Ausgabe
-        DegG = CShort(Int((relatGr - sdeggss) * 60))    ' Minuten
-        DegM = CShort(Int((((relatGr - sdeggss) * 60) - DegG) * 60)) ' gleich Sek
-        DegS = ((relatGr - sdeggss) * 60 - DegG) * 60   ' hier schon Sek
+        ' Minuten and Sekunden are taken from the fraction of the degree.
+        Grad = CShort(Fix(Laenge1))                ' Ausgabe
+        Minuten = CShort(Int((Laenge1 - Grad) * 60))    ' Minuten
+        Sekunden = ((Laenge1 - Grad) * 60 - Minuten) * 60   ' hier schon Sek
 
         ' The limit 59.99 matches the "##0.00" format, so seconds that would print as "60.00"
         ' become a carried minute instead. Example: Greenwich 0° gives 17.666666666, which splits
         ' into 17° 39' 59.9999976'' and is shown as 17° 40' 0.00''.
-        If DegS > 59.99 Then DegG += 1S : DegS = 0   ' Repair Rundungsfehler Sekunde
+        If Sekunden > 59.99 Then Minuten += 1S : Sekunden = 0   ' Repair Rundungsfehler Sekunde
         ' A carried minute can reach 60, which is passed on to the degrees.
-        If DegG = 60 Then sdeggss = sdeggss + 1S : DegG = 0 ' Repair Minuten
-        Me.TB_Output.Text = sdeggss.ToString & "°  " & DegG.ToString & "'  " & DegS.ToString("##0.00") & "''"
+        If Minuten = 60 Then Grad = Grad + 1S : Minuten = 0 ' Repair Minuten
+        Me.TB_Output.Text = Grad.ToString & "°  " & Minuten.ToString & "'  " & Sekunden.ToString("##0.00") & "''"
 
-        sdeggss = CShort(Fix(relatPa))
-        DegG = CShort(Int((relatPa - sdeggss) * 60))
-        DegM = CShort(Int((((relatPa - sdeggss) * 60) - DegG) * 60))
-        DegS = ((relatPa - sdeggss) * 60 - DegG) * 60
+        Grad = CShort(Fix(Laenge2))
+        Minuten = CShort(Int((Laenge2 - Grad) * 60))
+        Sekunden = ((Laenge2 - Grad) * 60 - Minuten) * 60
 
-        If DegS > 59.99 Then DegG += 1S : DegS = 0   ' Repair Rundungsfehler Sekunde
-        If DegG = 60 Then sdeggss = sdeggss + 1S : DegG = 0 ' Repair Minuten
+        If Sekunden > 59.99 Then Minuten += 1S : Sekunden = 0   ' Repair Rundungsfehler Sekunde
+        If Minuten = 60 Then Grad = Grad + 1S : Minuten = 0 ' Repair Minuten
 
-        Me.TB_Output2.Text = sdeggss.ToString & "°  " & DegG.ToString & "'  " & DegS.ToString("##0.00") & "''"
+        Me.TB_Output2.Text = Grad.ToString & "°  " & Minuten.ToString & "'  " & Sekunden.ToString("##0.00") & "''"
 
     End Sub
 
