@@ -45,7 +45,7 @@ Public Class DatPluMiTage
     Private Sub DatPluMiTage_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview is on, so Enter reaches the form first; marking it handled here stops the
         ' text box's own Enter handling.
-        If e.KeyChar = Convert.ToChar(13) Then ' Ignoriere Taste <cr>
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then ' Ignoriere Taste <cr>
             If BeepOn = False Then
                 e.Handled = True
                 Exit Sub

@@ -29,7 +29,7 @@ Public Class DatumRueck
 
     Private Sub DatumRueck_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
         ' Stellt bei gedrückter Entertaste das Fehler-Beep ab
-        If e.KeyChar = Convert.ToChar(13) AndAlso BeepOn = False Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) AndAlso BeepOn = False Then
             ' KeyPreview is set, so the form sees Enter before the focused text box. Marking it
             ' handled stops the beep when BeepOn is False.
             e.Handled = True

@@ -51,7 +51,7 @@ Public Class FerroGreenw
 
 
     Private Sub FerroGreenw_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' Marking Enter as handled keeps the text box from beeping. KeyPreview lets the form
             ' see the key first.
             If M0Common.BeepOn = True Then
@@ -133,7 +133,7 @@ Public Class FerroGreenw
 
     Private Sub TB_InpGrad_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_InpGrad.KeyUp
 
-        If (e.KeyValue = 13) Then
+        If (e.KeyValue = Keys.Enter) Then
             Try
                 ' Int floors, so "7,9" gives 7 and "-0,5" gives -1, which is then rejected.
                 GradIn = CShort(Int(CType(TB_InpGrad.Text, Single)))
@@ -159,7 +159,7 @@ Public Class FerroGreenw
     End Sub
     Private Sub TB_InpMin_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_InpMin.KeyUp
 
-        If (e.KeyValue = 13) Then
+        If (e.KeyValue = Keys.Enter) Then
             Try
                 MinIn = CShort(Int(CType(TB_InpMin.Text, Single)))
                 TB_InpMin.Text = MinIn.ToString
@@ -183,7 +183,7 @@ Public Class FerroGreenw
     End Sub
     Private Sub TB_InpSek_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_InpSek.KeyUp
 
-        If (e.KeyValue = 13) Then
+        If (e.KeyValue = Keys.Enter) Then
             Dim TBSek As String
             TBSek = TB_InpSek.Text
             ' Dot and comma are turned into the current culture's decimal mark before CType

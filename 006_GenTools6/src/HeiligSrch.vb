@@ -17,7 +17,7 @@ Public Class HeiligSrch
         ' ********************************************************
         ' * If <CR> is pressed, do nothing (do not treat it as a beep).
         ' ********************************************************
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' KeyPreview is True, so the form sees Enter before the text box; marking it handled
             ' here suppresses the beep of a single-line text box.
             If BeepOn = False Then

@@ -117,7 +117,7 @@ Public Class IslamKalMon
 
     Private Sub TB_JahrInp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_JahrInp.KeyUp
         'Aus Monatslistbox oder Textbox lesen, anzeigen
-        If e.KeyValue <> 13 Then
+        If e.KeyValue <> Keys.Enter Then
             ' --- Flag zurücknehmen bei KeyUp, berechnen bei Enter 
             TB_JahrInp.BackColor = Color.White
             ' Any key other than Enter invalidates the year. Paint then shows nothing, and no

@@ -42,7 +42,7 @@ Public Class JuedKalMon
     ''' </summary>
     Private Sub JuedKalMon_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Hier reagiere ich nur auf Return.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Not BeepOn Then
                 e.Handled = True
             End If

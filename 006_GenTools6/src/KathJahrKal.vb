@@ -25,7 +25,7 @@ Public Class KathJahrKal
 
     Private Sub KathJahrKal_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' Enter is marked handled unless BeepOn is set, so the key goes no further.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Not BeepOn Then
                 e.Handled = True
             End If
@@ -54,7 +54,7 @@ Public Class KathJahrKal
         ' Enter confirms a new value.
         JahrInValid = False
         TB_JahrInp.BackColor = Color.White
-        If e.KeyValue = 13 Then
+        If e.KeyValue = Keys.Enter Then
             ClearAll()
             Try
                 ' The text is converted implicitly; empty, non-numeric or out-of-Int16 input

@@ -31,7 +31,7 @@ Public Class LatOrte
     Private Sub AltDeu_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form see Enter before the text box does; marking it handled
         ' suppresses the default Enter handling, while the search itself runs in TB_NameIn_KeyUp.
-        If e.KeyChar = Convert.ToChar(13) AndAlso BeepOn = False Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) AndAlso BeepOn = False Then
             e.Handled = True                'V2.21
         End If
     End Sub
@@ -48,7 +48,7 @@ Public Class LatOrte
         Dim Buch As Char, j As Short, i As Short
         ' Any key other than Return only resets the colours and the status line, so a search
         ' starts only on Return.
-        If e.KeyValue <> 13 Then        'We look for RETURN
+        If e.KeyValue <> Keys.Enter Then        'We look for RETURN
             TB_NameIn.BackColor = Color.White                           'V2.21
             L_Status.BackColor = SystemColors.Control                   'V2.09
             L_Status.Text = ""                                          'V2.11

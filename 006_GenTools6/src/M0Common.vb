@@ -952,7 +952,7 @@ Public Module M0Common
 
         Clipboard.AppendLine(myHeader)
         ' The extra CR LF leaves a blank line under the header rule.
-        Clipboard.AppendLine(myLine & Chr(13) & Chr(10))
+        Clipboard.AppendLine(myLine & vbCrLf)
         ' Alle Listboxelemente kopieren
 
         If theListbox.Name Is "LB_HerrschNamen" Then    ' Also Herrscherliste
@@ -993,7 +993,7 @@ Public Module M0Common
 
         Clipboard.AppendLine(myLine)
         ' "g" gives the short date and time of the current culture.
-        Clipboard.AppendLine(Chr(13) & Chr(10) & "Kopie erzeugt aus GenTools6 V" & GT_Version() & " am " & _
+        Clipboard.AppendLine(vbCrLf & "Kopie erzeugt aus GenTools6 V" & GT_Version() & " am " & _
                              thisMoment.ToString("g") & ", " & Chr(169) & " " & My.Application.Info.Copyright)
 
 

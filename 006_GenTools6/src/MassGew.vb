@@ -225,8 +225,8 @@ Public Class MassGew
     Private Sub TB_Input_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) _
               Handles TB_Input.KeyUp
 
-        ' Only Enter (13) converts. Any other key clears the error state.
-        If Not e.KeyValue = 13 Then
+        ' Only Enter converts. Any other key clears the error state.
+        If Not e.KeyValue = Keys.Enter Then
             TB_Input.BackColor = Color.White
             L_Status.BackColor = SystemColors.Control
             L_Status.Text = ""

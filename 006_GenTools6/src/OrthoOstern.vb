@@ -8,7 +8,7 @@ Public Class OrthoOstern
 
     Private Sub OrthoOstern_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
         ' KeyPreview lets the form swallow Enter unless BeepOn is set.
-        If e.KeyChar = Convert.ToChar(13) AndAlso Not BeepOn Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) AndAlso Not BeepOn Then
             e.Handled = True
         End If
     End Sub
@@ -55,7 +55,7 @@ Public Class OrthoOstern
     '*******************************************************************************************
     Private Sub TB_JahrInp_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TB_JahrInp.KeyUp
         ' Only Enter triggers the calculation. Any other key just resets the status line.
-        If e.KeyValue <> 13 Then
+        If e.KeyValue <> Keys.Enter Then
             'Laufender Input: Felder löschen
             JahrIO = False
             L_Status.Text = ""

@@ -51,7 +51,7 @@ Public Class Osterdatum
 
         'Prevents beep on pressing Enter key.
 
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             ' KeyPreview lets the form see Enter first; it is swallowed only when BeepOn is off.
             If Not BeepOn Then e.Handled = True
             ' No Beep.
@@ -81,7 +81,7 @@ Public Class Osterdatum
 
         'Handles year input.
 
-        If e.KeyValue <> 13 Then
+        If e.KeyValue <> Keys.Enter Then
             ' Any key other than Enter marks the input as not yet accepted and clears the error
             ' state.
             JahrIO = False  ' Input nur gueltig, wenn Enter.

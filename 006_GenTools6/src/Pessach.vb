@@ -19,7 +19,7 @@ Partial Public Class Pessach
 
         ' KeyPreview is on, so the form sees Enter before the text box does; marking it handled
         ' when BeepOn is off suppresses the Enter beep.
-        If e.KeyChar = Convert.ToChar(13) Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) Then
             If Not BeepOn Then e.Handled = True
         End If
 

@@ -6,7 +6,7 @@ Public Class SoundexC
 	Private Sub SoundexC_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles MyBase.KeyPress
 		' KeyPreview lets the form see Enter before the text box does; marking it handled
 		' suppresses Enter's default handling unless BeepOn is set.
-		If e.KeyChar = Convert.ToChar(13) AndAlso Not BeepOn Then e.Handled = True
+		If e.KeyChar = Convert.ToChar(Keys.Enter) AndAlso Not BeepOn Then e.Handled = True
 	End Sub
 
 	Private Sub SoundexC_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -26,7 +26,7 @@ Public Class SoundexC
 		L_Status.Text = ""
 		L_Status.BackColor = SystemColors.Control
 
-		If e.KeyValue = 13 Then
+		If e.KeyValue = Keys.Enter Then
 			If TB_NameInp.Text = "" Then Exit Sub
 			Soundex(TB_NameInp.Text, SndxTx1, SndxTx2, ErrNo)
 			' Any nonzero ErrNo counts as failure; the outputs stay empty.

@@ -75,9 +75,9 @@ Public Class TagesInfos
     L_Status.BackColor = SystemColors.Control
     L_Status.Text = ""
 
-    ' Handles KeyDown. Only Enter (13) triggers the calculation; any other key only clears the
+    ' Handles KeyDown. Only Enter triggers the calculation; any other key only clears the
     ' error state.
-    If e.KeyValue <> 13 Then
+    If e.KeyValue <> Keys.Enter Then
       'Textbox auf inputfarbe setzen, falls sie weiß ist (= nach einen Error)
       TB_Datum.BackColor = Color.White
       Exit Sub

@@ -38,7 +38,7 @@ Public Class UmrIslam
         ' With KeyPreview on, the form sees Enter before the year boxes. Marking it handled stops
         ' further processing of the key press. The KeyUp handlers still get Enter, since only
         ' KeyPress is handled.
-        If e.KeyChar = Convert.ToChar(13) AndAlso BeepOn = False Then
+        If e.KeyChar = Convert.ToChar(Keys.Enter) AndAlso BeepOn = False Then
             e.Handled = True
         End If
     End Sub
