@@ -97,7 +97,7 @@ Public Class CalendarTests
         Assert.Equal("14", W.TB_NumAur.Text)
         Assert.Equal("19.", W.TB_OsternT.Text)
         Assert.Equal("April", W.TB_OsternM.Text)
-        ' Slip: golden number 13 (1247) has a second new moon on 31 December.
+        ' Slips: golden number 13 (1247) has its December new moons on the 1st and the 31st.
         Type(W.TB_JahrInp, "1247")
         Type(W.TB_MonatInp, "12")
         Assert.Equal("1", W.TB_Neumond1.Text)
