@@ -206,10 +206,6 @@ Ende:
                     Result = (Size / MbSize).ToString("N") & " MB"
                     Exit Try
                 End If
-                If numKB < 10000000 Then
-                    Result = (Size / MbSize / KbSize).ToString("N") & " GB"
-                    Exit Try
-                End If
                 Result = (Size / MbSize / KbSize).ToString("N") & " GB"
             Catch ex As Exception
                 Result = Size.ToString
