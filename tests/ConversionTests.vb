@@ -122,6 +122,33 @@ Public Class ConversionTests
         Assert.Equal("", W.L_Status.Text)
         W.LB_TageG.SelectedIndex = 0
         Assert.Equal(C_ErrDatum & C_Err19, W.L_Status.Text)
+        W.BN_Julian.PerformClick()
+        Assert.Equal(C_ErrDatum & C_Err19, W.L_Status.Text)
+        Assert.Equal("", W.TB_DatOutG.Text)
+    End Sub
+
+    <Fact>
+    Public Sub JulianButton_AfterADateRejectedInGregorian_ConvertsTheShownDate()
+        Dim J = Open(Of UmrJul)(Function(M) M.M_UmrJul)
+        Type(J.TB_JahrInp, "2024")
+        J.LB_Monate.SelectedIndex = 9
+        J.LB_Tage.SelectedIndex = 9
+        Type(J.TB_JahrInp, "1582")
+        Assert.Equal(C_ErrDatum & C_Err09, J.L_Status.Text)
+        J.BN_Julian.PerformClick()
+        Assert.Equal("20. Oktober 1582", J.TB_DatOut.Text)
+        Dim I = Open(Of UmrIslam)(Function(M) M.M_UmrIslam)
+        Type(I.TB_JahrInp, "1445")
+        I.LB_Monate.SelectedIndex = 8
+        I.LB_Tage.SelectedIndex = 0
+        Type(I.TB_JahrInp, "990")
+        Assert.Equal(C_Err34, I.L_Status.Text)
+        Type(I.TB_JahrInpG, "1582")
+        I.LB_MonateG.SelectedIndex = 8
+        Assert.Equal(C_Err35, I.L_Status.Text)
+        I.BN_Julian.PerformClick()
+        Assert.EndsWith("1582", I.TB_DatOut.Text)
+        Assert.StartsWith(C_Der & I.LB_TageG.SelectedItem.ToString & ". Sep", I.L_UmrDatumG1.Text)
     End Sub
 
 End Class

@@ -556,11 +556,17 @@ Public Class UmrIslam
         BN_Julian.BackColor = BtnOnColor
         Call ClearAll()
         If CheckValidYear() = True Then
+            DatumInt = JahrIn * 10000 + MonatIn * 100 + TagIn
             Call CalcIslamToJulGreg(DatumInt)
         End If
         Call ClearAllG()
         If CheckValidYearG() = True Then
-            Call CalcJulGregToIslam(DatumIntG)
+            DatumIntG = JahrInG * 10000 + MonatInG * 100 + TagInG
+            If DatumIntG >= IslamKalBeginnDat Then
+                Call CalcJulGregToIslam(DatumIntG)
+            Else
+                UserErr(L_Status, C_ErrDatum, C_Err19, 0)
+            End If
         End If
     End Sub
 

@@ -171,6 +171,7 @@ Public Class UmrJul
         If Datum < JulEndeDat + 1 Then
             UserErr(L_Status, C_ErrDatum, C_Err17, 0) : Exit Sub
         End If
+        DatumInt = Datum
         ClearAll()                                        ' Freeze beseitigen
         CalcAndPaint()                                    ' Werte abgreifen und Kalenderblatt zeichnen
     End Sub
