@@ -151,4 +151,14 @@ Public Class ConversionTests
         Assert.StartsWith(C_Der & I.LB_TageG.SelectedItem.ToString & ". Sep", I.L_UmrDatumG1.Text)
     End Sub
 
+    <Fact>
+    Public Sub UmrJued_YearEnteredInKislev_LeavesNoError()
+        Dim W = Open(Of UmrJued)(Function(M) M.M_UmrJued)
+        Type(W.TB_JahrInp, "5785")
+        W.LB_Monate.SelectedIndex = 2
+        Type(W.TB_JahrInp, "5786")
+        Assert.Equal("", W.L_Status.Text)
+        Assert.NotEqual("", W.TB_DatOut.Text)
+    End Sub
+
 End Class

@@ -198,6 +198,9 @@ Public Class UmrJued
                Exit Sub
             End If
 
+            ' The year is marked valid before the day list is set, whose handler checks it, and
+            ' before the upper-limit test below.
+            JahrInValid = True                                        'Load the Status variable so that it's checkd
             ' Only months 2 and 3 change length with the year, so only they need the day list
             ' rebuilt.
             If MonatIn = 2 Or MonatIn = 3 Then                        'Load the Tage listbox with the number of days for the
@@ -221,8 +224,6 @@ Public Class UmrJued
                LB_Tage.SelectedIndex = TagIn - 1
             End If
 
-            ' The year is marked valid before the upper-limit test below.
-            JahrInValid = True                                        'Load the Status variable so that it's checkd
             TB_JahrInp.BackColor = TxtBoxInpColor
             DatumInt = JahrIn * CInt(10 ^ 4) + MonatIn * 100 + TagIn  'Build the date in Juedisch calendar in JMT format.
             If DatumInt > JuedLimDat Then                             'Verify the date is not out-of-range for the juedisch calendar  
