@@ -149,6 +149,18 @@ Public Class ConversionTests
         I.BN_Julian.PerformClick()
         Assert.EndsWith("1582", I.TB_DatOut.Text)
         Assert.StartsWith(C_Der & I.LB_TageG.SelectedItem.ToString & ". Sep", I.L_UmrDatumG1.Text)
+        Dim U = Open(Of UmrJued)(Function(M) M.M_UmrJued)
+        Type(U.TB_JahrInp, "5785")
+        U.LB_Monate.SelectedIndex = 1
+        U.LB_Tage.SelectedIndex = 0
+        Type(U.TB_JahrInp, "5343")
+        U.LB_Monate.SelectedIndex = 0
+        Type(U.TB_JahrInpG, "1582")
+        U.LB_MonateG.SelectedIndex = 8
+        Assert.Equal(C_ErrDatum & C_Err09, U.L_Status.Text)
+        U.BN_Julian.PerformClick()
+        Assert.Equal("17. September 1582", U.TB_DatOut.Text)
+        Assert.StartsWith(C_Der & U.LB_TageG.SelectedItem.ToString & ". Sep", U.L_UmrDatumG1.Text)
     End Sub
 
     <Fact>

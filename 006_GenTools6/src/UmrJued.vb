@@ -585,9 +585,15 @@ Public Class UmrJued
       BN_Julian.BackColor = BtnOnColor
 
       ClearAll()
-      If CheckValidYear() Then CalcJuedToJulGreg(DatumInt)
+      If CheckValidYear() Then
+         DatumInt = JahrIn * CInt(10 ^ 4) + MonatIn * 100 + TagIn
+         If DatumInt > JuedLimDat Then UserErr(L_Status, C_ErrDatum, C_Err26, 0) Else CalcJuedToJulGreg(DatumInt)
+      End If
       ClearAllG()
-      If CheckValidYearG() Then CalcJulGregToJued(DatumIntG)
+      If CheckValidYearG() Then
+         DatumIntG = JahrInG * CInt(10 ^ 4) + MonatInG * 100 + TagInG
+         CalcJulGregToJued(DatumIntG)
+      End If
    End Sub
 
 #End Region
